@@ -89,7 +89,8 @@ Public Class license
     Private LAST_URL As String = ""
 
     Private Sub tcontrol_Tick(sender As Object, e As EventArgs) Handles tcontrol.Tick
-        If (licencia.StatusText.StartsWith("http://")) Then
+        ' StatusText is Nothing where there is no browser engine; then there is no link to record.
+        If (licencia.StatusText IsNot Nothing AndAlso licencia.StatusText.StartsWith("http://")) Then
             LAST_URL = licencia.StatusText
         End If
     End Sub
