@@ -147,7 +147,7 @@ Public Class backups
             Dim diar3 As FileInfo() = di3.GetFiles("*.*", SearchOption.AllDirectories)
             Dim dra3 As FileInfo
             For Each dra3 In diar3
-                Dim filename As String = dra3.FullName.Replace(l1_path, "")
+                Dim filename As String = dra3.FullName.Replace(di3.FullName, "")
                 L3.Items.Add(filename)
             Next
 

@@ -76,7 +76,7 @@ Public Class excludedirs
                 If CFG_DIRS_OUT.Text = "" Then
                     CFG_DIRS_OUT.Text = dirfinal
                 Else
-                    CFG_DIRS_OUT.Text = CFG_DIRS_OUT.Text & vbCr & dirfinal
+                    CFG_DIRS_OUT.Text = CFG_DIRS_OUT.Text & vbLf & dirfinal
                 End If
             Next
         End If

@@ -665,8 +665,10 @@ Partial Public Class main
             LINK_DESTINO = ""
             FILEDEST = ""
 
+            ' The platform's separator, as in the listed paths: "\" on Windows, "/" under Mono.
+            Dim SEP As String = Path.DirectorySeparatorChar
             FILEPARENT = Path.GetFileName(Path.GetDirectoryName(file))
-            FILEPATH_DEST = "\" & FILEPARENT & "\" & FILENAME
+            FILEPATH_DEST = SEP & FILEPARENT & SEP & FILENAME
 
             If idLista = 1 Then
                 LINK_ORIGEN = origen.Text
@@ -683,8 +685,8 @@ Partial Public Class main
             FILEDIR = file.Replace(FILEPATH_DEST, "·")
             ' String.Replace is case-sensitive, so the folder text must match the case used in the
             ' listed paths.
-            FILEDEST = FILEDIR.Replace(LINK_ORIGEN, LINK_DESTINO) & "\" & FILENAME
-            FILEDEST = FILEDEST.Replace("·", "\" & FILEPARENT)
+            FILEDEST = FILEDIR.Replace(LINK_ORIGEN, LINK_DESTINO) & SEP & FILENAME
+            FILEDEST = FILEDEST.Replace("·", SEP & FILEPARENT)
             FILEDEST = FILEDEST.Replace(LINK_ORIGEN, LINK_DESTINO)
 
             Return FILEDEST
@@ -766,7 +768,7 @@ Partial Public Class main
             ' "a\b.txt" once leading separators and spaces are stripped. The result is appended to
             ' the backup folder.
             Dim NN = file.Replace(destino.Text, "")
-            Do While (NN.StartsWith("\") Or NN.StartsWith(" "))
+            Do While (NN.StartsWith(Path.DirectorySeparatorChar) Or NN.StartsWith(" "))
                 NN = NN.Substring(1)
             Loop
             NN = NN.Replace("\\", "\")

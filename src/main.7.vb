@@ -707,11 +707,12 @@ Partial Public Class main
                 Dim dd2 As String = array2.Item(i).ToString.Replace("*", "")
                 Dim dd3 As String = array2.Item(i).ToString.Replace("*", "")
 
-                ' "*bin*" gives "\bin\", "\bin" and "bin\". Matching is by substring, so
-                ' "c:\proj\bin\debug", "c:\proj\binaries" and "c:\mybin\x" are all excluded.
-                dd1 = "\" & dd1 & "\"
-                dd2 = "\" & dd2
-                dd3 = dd3 & "\"
+                ' "*bin*" gives "\bin\", "\bin" and "bin\" with the platform's separator, as in
+                ' the listed folders. Matching is by substring, so "c:\proj\bin\debug",
+                ' "c:\proj\binaries" and "c:\mybin\x" are all excluded.
+                dd1 = Path.DirectorySeparatorChar & dd1 & Path.DirectorySeparatorChar
+                dd2 = Path.DirectorySeparatorChar & dd2
+                dd3 = dd3 & Path.DirectorySeparatorChar
 
                 If directorio.Contains(dd1) = True Or directorio.Contains(dd2) = True Or directorio.Contains(dd3) = True Then
                     exit_directorio = True

@@ -150,7 +150,7 @@ Public Class tool_recopilar
             If lista.Text = "" Then
                 lista.Text = i
             Else
-                lista.Text &= vbCr & i
+                lista.Text &= vbLf & i
             End If
         Next
 
@@ -333,7 +333,7 @@ Public Class tool_recopilar
                         If lista.Text = "" Then
                             lista.Text = f
                         Else
-                            lista.Text &= vbCr & f
+                            lista.Text &= vbLf & f
                         End If
                     End If
                 Next
@@ -396,7 +396,7 @@ Public Class tool_recopilar
                         If Not lista.Text.Contains(ff) Then
                             ' When the box starts empty this leaves a blank first line. Generation
                             ' drops it because no file exists at that path.
-                            lista.Text &= vbCr & ff
+                            lista.Text &= vbLf & ff
                         End If
                     Next
 

@@ -99,9 +99,130 @@ Public Module Ayudante
                End Function
     End Function
 
+    ''' <summary>
+    ''' Clicks a control of the program, as the user does, whatever its kind.
+    ''' </summary>
+    Public Sub Clic(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' A new main, once the update check that its constructor starts on another thread is over.
+    ''' </summary>
+    Public Function NuevoMain() As main
+        Dim m As New main()
+        Dim hilo = CType(GetType(main).GetField("thread_updater", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m), Threading.Thread)
+        hilo.Join()
+        Return m
+    End Function
+
+    ''' <summary>
+    ''' Opens main on the project of lastproject.ini, as after the start, with its timers off.
+    ''' </summary>
+    Public Function AbrirMain() As main
+        Dim m As main = NuevoMain()
+        m.proceso_inicial()
+        m.tautostart.Enabled = False
+        m.tcontrol.Enabled = False
+        Return m
+    End Function
+
+    ''' <summary>
+    ''' Source /4711/1 and destination /4711/2: a.txt equal, sub/c.txt changed, sub/b.txt new, sub/d.txt
+    ''' only in the destination, bin/x.txt in a folder excluded by the *bin* pattern.
+    ''' </summary>
+    Public Sub CrearCarpetas()
+        Escribir(RAIZ & "/1/a.txt", "one")
+        Escribir(RAIZ & "/1/sub/b.txt", "changed")
+        Escribir(RAIZ & "/1/sub/c.txt", "changed")
+        Escribir(RAIZ & "/1/bin/x.txt", "x")
+        Escribir(RAIZ & "/2/a.txt", "one")
+        Escribir(RAIZ & "/2/sub/c.txt", "old")
+        Escribir(RAIZ & "/2/sub/d.txt", "d")
+    End Sub
+
+    ''' <summary>
+    ''' Main on a project over CrearCarpetas, analysed with all dates, past the activation check.
+    ''' </summary>
+    Public Function MainAnalizado() As main
+        Limpiar()
+        CrearProyecto("SYNC")
+        CrearCarpetas()
+        activacion.setEstado("ok")
+        Dim m As main = AbrirMain()
+        cfgParameters.DIRECTORIOS_NO = "*bin*"
+        m.origen.Text = RAIZ & "/1" : m.destino.Text = RAIZ & "/2"
+        m.forzarTodos.Tag = "TRUE"
+        m.AnalizarAhora()
+        Return m
+    End Function
+
+    ''' <summary>
+    ''' The rows of a list as "path below the root = status".
+    ''' </summary>
+    Public Function Filas(m As main, Optional lista As Integer = 1) As List(Of String)
+        Dim g As DataGridView = If(lista = 1, m.LISTA_ORIGEN, m.LISTA_DESTINO)
+        Dim ruta As Integer = If(lista = 1, m.cruta.Index, m.cruta2.Index)
+        Dim estado As Integer = If(lista = 1, m.cestado.Index, m.cestado2.Index)
+        Dim r As New List(Of String)
+        For Each f As DataGridViewRow In g.Rows
+            r.Add(CStr(f.Cells(ruta).Value).Substring(RAIZ.Length + 3) & "=" & CStr(f.Cells(estado).Value))
+        Next
+        r.Sort()
+        Return r
+    End Function
+
     Private Function TextoDe(caja As Form) As String
         Dim campo = caja.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Return If(campo Is Nothing, caja.Text, CStr(campo.GetValue(caja)))
     End Function
 
 End Module
+
+''' <summary>
+''' Starts stubs/vendor_server.py, the stand-in of the vendor's web server, on a free port with a
+''' copy of its files, and sends the program's web requests to it as their proxy.
+''' </summary>
+Public Class ServidorVendor
+    Implements IDisposable
+
+    Public ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "vendor_www_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly proceso As Process
+    Private ReadOnly proxyAnterior As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+
+    Public Sub New()
+        Dim stubs As String = Path.GetFullPath(Path.Combine(sistema.d_PROGRAMA.Replace("\", "/"), "../../../../stubs"))
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(stubs, "vendor_www"), Carpeta)
+        Dim puerto As Integer = PuertoLibre()
+        proceso = Process.Start(New ProcessStartInfo("python3", String.Format("""{0}"" {1} ""{2}""", Path.Combine(stubs, "vendor_server.py"), puerto, Carpeta)) With {.UseShellExecute = False})
+        Dim inicio As Date = Now
+        Do
+            Try
+                Using c As New Net.Sockets.TcpClient("127.0.0.1", puerto)
+                End Using
+                Exit Do
+            Catch ex As Exception
+                If (Now - inicio).TotalSeconds > 10 Then Throw
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", puerto)
+    End Sub
+
+    ''' <summary>
+    ''' A local port with nothing listening on it.
+    ''' </summary>
+    Public Shared Function PuertoLibre() As Integer
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim puerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Return puerto
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Net.WebRequest.DefaultWebProxy = proxyAnterior
+        proceso.Kill()
+        Directory.Delete(Carpeta, True)
+    End Sub
+End Class
