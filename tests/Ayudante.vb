@@ -26,6 +26,7 @@ Public Module Ayudante
         File.WriteAllText(sistema.d_PROGRAMA & "License.ini", "accepted")
         File.WriteAllText(sistema.d_PROGRAMA & "firstload.ini", "First load")
         sistema.crearDirs()
+        idioma.generarIdiomaDef()
         File.WriteAllText(sistema.f_rate_file, "rated")
         sistema.d_CURRENT_PROJECT = ""
         sistema.OCUPADO = False
@@ -170,6 +171,21 @@ Public Module Ayudante
         Next
         r.Sort()
         Return r
+    End Function
+
+    ''' <summary>
+    ''' A step that accepts the open file or folder dialog, typing the file name first when given.
+    ''' </summary>
+    Public Function Dialogo(Optional archivo As String = Nothing) As Func(Of Boolean)
+        Return Function()
+                   Dim d As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
+                   If d Is Nothing OrElse Not d.Visible Then Return False
+                   If archivo IsNot Nothing Then
+                       d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = archivo
+                   End If
+                   d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" Or b.Text = "OK").PerformClick()
+                   Return True
+               End Function
     End Function
 
     Private Function TextoDe(caja As Form) As String
