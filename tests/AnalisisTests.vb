@@ -52,8 +52,7 @@ Public Class AnalisisTests
     <Fact>
     Public Sub ExcluirCarpeta_QuitaSusFilas()
         Dim m As main = MainAnalizado()
-        m.LISTA_ORIGEN.Sort(m.cruta, ComponentModel.ListSortDirection.Ascending)
-        m.ROWSELECTED1 = 1
+        SeleccionarFila(m, "sub/b.txt")
         Pasos(Function()
                   Dim e = Abierto(Of excludedirs)()
                   If e Is Nothing OrElse e.CFG_DIRS_OUT.Text = "" Then Return False

@@ -25,7 +25,6 @@ Public Module Ayudante
         Next
         File.WriteAllText(sistema.d_PROGRAMA & "License.ini", "accepted")
         File.WriteAllText(sistema.d_PROGRAMA & "firstload.ini", "First load")
-        sistema.crearDirs()
         idioma.generarIdiomaDef()
         File.WriteAllText(sistema.f_rate_file, "rated")
         sistema.d_CURRENT_PROJECT = ""
@@ -171,6 +170,16 @@ Public Module Ayudante
         Next
         r.Sort()
         Return r
+    End Function
+
+    ''' <summary>
+    ''' Sorts the source list by path and makes the row of the file below the root the selected one,
+    ''' as a click on it does.
+    ''' </summary>
+    Public Function SeleccionarFila(m As main, ruta As String) As main
+        m.LISTA_ORIGEN.Sort(m.cruta, ComponentModel.ListSortDirection.Ascending)
+        m.ROWSELECTED1 = Filas(m).FindIndex(Function(f) f.StartsWith(ruta & "="))
+        Return m
     End Function
 
     ''' <summary>

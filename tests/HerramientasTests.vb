@@ -3,12 +3,6 @@
 ''' </summary>
 Public Class HerramientasTests
 
-    Private Shared Function Ordenado(m As main, ruta As String) As main
-        m.LISTA_ORIGEN.Sort(m.cruta, ComponentModel.ListSortDirection.Ascending)
-        m.ROWSELECTED1 = Filas(m).FindIndex(Function(f) f.StartsWith(ruta & "="))
-        Return m
-    End Function
-
     ''' <summary>
     ''' Waits for the comparer to load both files and returns MD5 labels and panel colour.
     ''' </summary>
@@ -67,9 +61,9 @@ Public Class HerramientasTests
         Dim m As main = MainAnalizado()
         Dim igual As New List(Of String), distinto As New List(Of String)
         Pasos(LeerComparador(igual))
-        Ordenado(m, "a.txt").cargarArchivoSeleccionado(False)
+        SeleccionarFila(m, "a.txt").cargarArchivoSeleccionado(False)
         Pasos(LeerComparador(distinto))
-        Ordenado(m, "sub/c.txt").cargarArchivoSeleccionado(False)
+        SeleccionarFila(m, "sub/c.txt").cargarArchivoSeleccionado(False)
         Assert.Equal(igual(0), igual(1))
         Assert.Equal("PaleGreen", igual(2))
         Assert.NotEqual(distinto(0), distinto(1))
@@ -86,7 +80,7 @@ Public Class HerramientasTests
         Escribir(RAIZ & "/1/sub/e.log", "log")
         m.AnalizarAhora()
         Pasos(Responder("Yes"))
-        Ordenado(m, "sub/e.log").filtrarExtensiones()
+        SeleccionarFila(m, "sub/e.log").filtrarExtensiones()
         Assert.Equal("log", cfgParameters.EXTENSIONES_NO.Trim())
         Assert.Equal({"a.txt=IGUAL", "sub/b.txt=NUEVO", "sub/c.txt=MODIFICADO"}, Filas(m))
         m.Dispose()

@@ -18,11 +18,6 @@ Public Class NotepadTests
         Return log
     End Function
 
-    Private Shared Sub SeleccionarFila(m As main, ruta As String)
-        m.LISTA_ORIGEN.Sort(m.cruta, ComponentModel.ListSortDirection.Ascending)
-        m.ROWSELECTED1 = Filas(m).FindIndex(Function(f) f.StartsWith(ruta & "="))
-    End Sub
-
     ''' <summary>
     ''' Job 10: the includes of an ASP page are sorted into found, missing and virtual, and a double
     ''' click on the missing list hands that list to Notepad.
