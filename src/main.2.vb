@@ -207,6 +207,8 @@ Partial Public Class main
     ''' The Tag set here is what lnkUpdate reads to decide between checking again and downloading.
     ''' </summary>
     Public Sub mensaje_update(ByVal mensaje As String, ByVal color_panel As Color, ByVal activo As Boolean)
+        ' From the update thread the work is handed to main's UI thread, once main has its window.
+        If Me.InvokeRequired Then Me.BeginInvoke(New Action(Of String, Color, Boolean)(AddressOf mensaje_update), mensaje, color_panel, activo) : Exit Sub
         Try
             pupdates.FillColor = color_panel
             pupdates.Refresh()

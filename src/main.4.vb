@@ -283,7 +283,7 @@ Partial Public Class main
                                             Dim lista_row As Integer = LISTA_ORIGEN.RowCount - 1
 
                                             .Item(clock_imagen.Index, lista_row).Value = iLCK0.Image
-                                            .Item(clock_check.Index, lista_row).Value = False
+                                            .Item(clock_check.Index, lista_row).Value = sistema.estaBloqueado(arch_nombre_origen)
 
                                             .Item(ccheck_imagen.Index, lista_row).Value = iCHECK0.Image
                                             .Item(ccheck.Index, lista_row).Value = arch_dif_origen

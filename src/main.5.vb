@@ -117,7 +117,7 @@ Partial Public Class main
         If PROCESO_INICIAL_REALIZADO Then
             ' A re-analysis is triggered only once the list exists and automatic analysis is
             ' configured.
-            If cfgParameters.AUTO_ANALYZE Then analizarArchivos(False)
+            If cfgParameters.AUTO_ANALYZE Then PROCESO_ANALISIS_SOLICITADO = True : analizarArchivos(False)
         End If
 
     End Sub

@@ -526,7 +526,7 @@ Partial Public Class main
                 ' The extension is added only if it is not already excluded, which avoids
                 ' duplicates in the space-separated list.
                 If ExtensionPermitida(extension) = True Then
-                    cfgParameters.EXTENSIONES_NO = cfgParameters.EXTENSIONES_NO & " " & extension
+                    cfgParameters.EXTENSIONES_NO = (cfgParameters.EXTENSIONES_NO & " " & extension).Trim()
                 End If
                 guardarCFG()
 
@@ -1047,6 +1047,7 @@ Partial Public Class main
 
     Public Sub AnalisisON()
 
+        AnalisisOFF()
         Try
 
             ' A watcher is created only when the source folder exists. It covers all subfolders

@@ -41,8 +41,10 @@ Partial Public Class main
                 O._2_OPERATION_WATCHER = e.ChangeType.ToString
                 O._3_DATE_WATCHER = Date.Now.ToString
                 O._4_FILE_BEFORE = ""
-                ARCHIVOS_REVISION.Add(O)
-                FLAG_WATCHER = True
+                SyncLock ARCHIVOS_REVISION
+                    ARCHIVOS_REVISION.Add(O)
+                    FLAG_WATCHER = True
+                End SyncLock
             End If
         Catch ex As Exception
 
@@ -64,8 +66,10 @@ Partial Public Class main
                 O._2_OPERATION_WATCHER = e.ChangeType.ToString
                 O._3_DATE_WATCHER = Date.Now.ToString
                 O._4_FILE_BEFORE = e.OldFullPath
-                ARCHIVOS_REVISION.Add(O)
-                FLAG_WATCHER = True
+                SyncLock ARCHIVOS_REVISION
+                    ARCHIVOS_REVISION.Add(O)
+                    FLAG_WATCHER = True
+                End SyncLock
             Else
                 Dim NOMBRE_ANTERIOR As String = e.OldFullPath
                 Dim POSICION_ARCHIVO_ANTERIOR As Integer = CInt(IIf(NOMBRE_ANTERIOR <> "", existeArchivoEnLista(NOMBRE_ANTERIOR), -1))
@@ -114,6 +118,8 @@ Partial Public Class main
         ' by the next tick. It is switched back on below the Try, so an exception cannot leave it
         ' stopped.
         tautocheck.Enabled = False
+        ' The watcher's threads add to the queue under the same lock, so no event meets the Clear.
+        Threading.Monitor.Enter(ARCHIVOS_REVISION)
         Try
             If FLAG_WATCHER = True Then
 
@@ -169,7 +175,7 @@ Partial Public Class main
                         TAMANO &= " KB"
 
                         LISTA_ORIGEN.Item(clock_imagen.Index, posicionArchivoLista).Value = iLCK0.Image
-                        LISTA_ORIGEN.Item(clock_check.Index, posicionArchivoLista).Value = False
+                        LISTA_ORIGEN.Item(clock_check.Index, posicionArchivoLista).Value = LOCK_ORIGEN
 
                         LISTA_ORIGEN.Item(ccheck_imagen.Index, posicionArchivoLista).Value = iCHECK0.Image
                         LISTA_ORIGEN.Item(ccheck.Index, posicionArchivoLista).Value = LOCK_ORIGEN
@@ -215,6 +221,7 @@ Partial Public Class main
             End If
         Catch ex As Exception
         End Try
+        Threading.Monitor.Exit(ARCHIVOS_REVISION)
         tautocheck.Enabled = True
     End Sub
 

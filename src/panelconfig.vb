@@ -332,7 +332,7 @@ Public Class panelconfig
             If Not palabra.Contains("*") Then
                 ' Words containing IDSEP are never copied into the text box.
                 If Not palabra.Contains(IDSEP) Then
-                    If Not CFG_EXTENSIONES_IN.Text.Contains(palabra) Then
+                    If Not CFG_EXTENSIONES_IN.Text.Split(" "c).Contains(palabra) Then
                         If CFG_EXTENSIONES_IN.Text = "" Then
                             CFG_EXTENSIONES_IN.Text = palabra
                         Else
@@ -375,7 +375,7 @@ Public Class panelconfig
 
             If Not palabra.Contains("*") Then
                 If Not palabra.Contains(IDSEP) Then
-                    If Not CFG_EXTENSIONES_OUT.Text.Contains(palabra) Then
+                    If Not CFG_EXTENSIONES_OUT.Text.Split(" "c).Contains(palabra) Then
                         If CFG_EXTENSIONES_OUT.Text = "" Then
                             CFG_EXTENSIONES_OUT.Text = palabra
                         Else

@@ -124,12 +124,11 @@ Public Class tool_recopilar
 
                 If Not COPIAR_ESTOS_ARCHIVOS.Contains(i) Then
                     COPIAR_ESTOS_ARCHIVOS.Add(i)
-                End If
-
-                ' This check ignores case. It counts every existing line, including repeated ones,
-                ' while the list rebuilt below keeps each path once.
-                If i.ToLower.Contains(dirCorte.ToLower) Or (i = "") Then
-                    nf += 1
+                    ' This check ignores case. Each path is counted once, as the list rebuilt
+                    ' below keeps it once.
+                    If i.ToLower.Contains(dirCorte.ToLower) Or (i = "") Then
+                        nf += 1
+                    End If
                 End If
 
             End If

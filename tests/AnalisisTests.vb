@@ -4,11 +4,14 @@
 Public Class AnalisisTests
 
     ''' <summary>
-    ''' Job 4: three statuses, the destination-only file in the second list, *bin* left out.
+    ''' Job 4: three statuses, the destination-only file in the second list, *bin* left out; the
+    ''' "until today" mode analyses the list again.
     ''' </summary>
     <Fact>
     Public Sub Analizar_ListaNuevoModificadoIgualYSoloDestino()
         Dim m As main = MainAnalizado()
+        Assert.Equal({"a.txt=IGUAL", "sub/b.txt=NUEVO", "sub/c.txt=MODIFICADO"}, Filas(m))
+        Clic(m.forzarHastaHoy)
         Assert.Equal({"a.txt=IGUAL", "sub/b.txt=NUEVO", "sub/c.txt=MODIFICADO"}, Filas(m))
         Assert.Equal({"sub/d.txt="}, Filas(m, 2).Select(Function(f) f.Substring(0, f.IndexOf("=") + 1)))
         Assert.Equal(1, m.CONT_NUEVOS)

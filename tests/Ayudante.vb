@@ -58,14 +58,19 @@ Public Module Ayudante
     ''' <summary>
     ''' Runs the steps one after another on a UI timer while a modal window of the program is open.
     ''' Each step waits until it returns True. A step must not block: a window that it opens is
-    ''' opened with BeginInvoke. A run that hangs ends the test process.
+    ''' opened with BeginInvoke, and a step that waits in a message box is not run again meanwhile.
+    ''' A run that hangs ends the test process.
     ''' </summary>
     Public Function Pasos(ParamArray acciones() As Func(Of Boolean)) As Timer
         Dim i As Integer = 0
         Dim t As New Timer With {.Interval = 150}
         Dim inicio As Date = Now
+        Dim enPaso As Boolean = False
         AddHandler t.Tick, Sub()
+                               If enPaso Then Return
+                               enPaso = True
                                If i < acciones.Length AndAlso acciones(i)() Then i += 1
+                               enPaso = False
                                If i = acciones.Length Or (Now - inicio).TotalSeconds > 60 Then
                                    t.Stop()
                                    If i < acciones.Length Then
@@ -77,6 +82,17 @@ Public Module Ayudante
         t.Start()
         Return t
     End Function
+
+    ''' <summary>
+    ''' Lets the window work until the condition holds, or 20 seconds have passed.
+    ''' </summary>
+    Public Sub Esperar(condicion As Func(Of Boolean))
+        Dim inicio As Date = Now
+        Do Until condicion() OrElse (Now - inicio).TotalSeconds > 20
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
 
     ''' <summary>
     ''' The first open form of the type, or Nothing.
@@ -111,10 +127,17 @@ Public Module Ayudante
     ''' </summary>
     Public Function NuevoMain() As main
         Dim m As New main()
-        Dim hilo = CType(GetType(main).GetField("thread_updater", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m), Threading.Thread)
-        hilo.Join()
+        EsperarActualizacion(m)
         Return m
     End Function
+
+    ''' <summary>
+    ''' Waits for the update check's thread, then lets main's window take what it handed on.
+    ''' </summary>
+    Public Sub EsperarActualizacion(m As main)
+        CType(GetType(main).GetField("thread_updater", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m), Threading.Thread).Join()
+        Application.DoEvents()
+    End Sub
 
     ''' <summary>
     ''' Opens main on the project of lastproject.ini, as after the start, with its timers off.

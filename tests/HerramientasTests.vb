@@ -72,17 +72,19 @@ Public Class HerramientasTests
     End Sub
 
     ''' <summary>
-    ''' Job 11: excluding a row's extension keeps it in EXTENSIONES_NO and removes its rows.
+    ''' Job 11: excluding a row's extension keeps it in EXTENSIONES_NO and removes its rows, but not
+    ''' the rows of files without an extension.
     ''' </summary>
     <Fact>
     Public Sub ExcluirExtension_QuitaSusFilas()
         Dim m As main = MainAnalizado()
         Escribir(RAIZ & "/1/sub/e.log", "log")
+        Escribir(RAIZ & "/1/readme", "readme")
         m.AnalizarAhora()
         Pasos(Responder("Yes"))
         SeleccionarFila(m, "sub/e.log").filtrarExtensiones()
-        Assert.Equal("log", cfgParameters.EXTENSIONES_NO.Trim())
-        Assert.Equal({"a.txt=IGUAL", "sub/b.txt=NUEVO", "sub/c.txt=MODIFICADO"}, Filas(m))
+        Assert.Equal("log", cfgParameters.EXTENSIONES_NO)
+        Assert.Equal({"a.txt=IGUAL", "readme=NUEVO", "sub/b.txt=NUEVO", "sub/c.txt=MODIFICADO"}, Filas(m))
         m.Dispose()
     End Sub
 
@@ -114,16 +116,18 @@ Public Class HerramientasTests
 
     ''' <summary>
     ''' Job 14: the collector copies the listed files under RECOPILATION with their paths below the
-    ''' base folder and writes the list beside them.
+    ''' base folder and writes the list beside them, each file once, in one click.
     ''' </summary>
     <Fact>
     Public Sub Recopilar_CopiaConRutasYEscribeLaLista()
         Dim m As main = MainAnalizado()
+        Dim mensajes As New List(Of String)
+        Dim avisos As Timer = Pasos(Responder("OK", mensajes))
         Pasos(Function()
                   Dim t = Abierto(Of tool_recopilar)()
                   If t Is Nothing OrElse Not t.Visible Then Return False
                   t.dCORTE.Text = RAIZ & "/1"
-                  t.lista.Text = RAIZ & "/1/a.txt" & vbLf & RAIZ & "/1/sub/b.txt"
+                  t.lista.Text = RAIZ & "/1/a.txt" & vbLf & RAIZ & "/1/sub/b.txt" & vbLf & RAIZ & "/1/a.txt"
                   Try
                       t.generarArchivos()
                   Catch ex As ComponentModel.Win32Exception
@@ -132,6 +136,8 @@ Public Class HerramientasTests
                   Return True
               End Function)
         m.mTOOLGENERATOR.PerformClick()
+        avisos.Stop()
+        Assert.Empty(mensajes)
         Dim envio As String = Directory.GetDirectories(Directory.GetDirectories(sistema.d_RECOPILATION.Replace("\", "/"))(0))(0)
         Assert.Equal("changed", File.ReadAllText(envio & "/1/sub/b.txt"))
         Assert.Equal("one", File.ReadAllText(envio & "/1/a.txt"))
@@ -166,20 +172,32 @@ Public Class HerramientasTests
     End Sub
 
     ''' <summary>
-    ''' Job 19: with auto check on (its default), a file changed in the source updates its row.
+    ''' Job 19: with auto check on (its default), a file changed in the source updates its row, and a
+    ''' locked one unlocks with one click; once the source is another folder, only that folder is
+    ''' watched.
     ''' </summary>
     <Fact>
     Public Sub AutoCheck_ActualizaLaFilaCambiada()
         Dim m As main = MainAnalizado()
+        m.LISTA_ORIGEN.Sort(m.cruta, ComponentModel.ListSortDirection.Ascending)
+        m.seleccionar_fila(m.clock_imagen.Index, 0)
         File.WriteAllText(RAIZ & "/1/a.txt", "edited")
-        Dim inicio As Date = Now
-        Do Until Filas(m).Contains("a.txt=MODIFICADO") OrElse (Now - inicio).TotalSeconds > 20
-            Application.DoEvents()
-            Threading.Thread.Sleep(50)
-        Loop
+        Esperar(Function() Filas(m).Contains("a.txt=MODIFICADO"))
+        Assert.Contains("a.txt=MODIFICADO", Filas(m))
+        m.LISTA_ORIGEN.Sort(m.cruta, ComponentModel.ListSortDirection.Ascending)
+        m.seleccionar_fila(m.clock_imagen.Index, 0)
+        Assert.False(sistema.estaBloqueado(RAIZ & "/1/a.txt"))
+
+        Escribir(RAIZ & "/3/e.txt", "e")
+        m.origen.Text = RAIZ & "/3"
+        m.AnalizarAhora()
+        File.WriteAllText(RAIZ & "/1/late.txt", "late")
+        Threading.Thread.Sleep(500)
+        File.WriteAllText(RAIZ & "/3/f.txt", "f")
+        Esperar(Function() Filas(m).Contains("f.txt=NUEVO"))
         m.OPC_AUTO_CHECK.Checked = False
         m.evalAutoCheck()
-        Assert.Contains("a.txt=MODIFICADO", Filas(m))
+        Assert.Equal({"e.txt=NUEVO", "f.txt=NUEVO"}, Filas(m))
         m.Dispose()
     End Sub
 

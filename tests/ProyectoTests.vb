@@ -120,6 +120,10 @@ Public Class ProyectoTests
         Assert.False(CBool(m.LISTA_ORIGEN(m.ccheck.Index, 2).Value))
         m.guardarCFG()
         Assert.Equal(RAIZ & "/1/sub/c.txt", File.ReadAllText(sistema.d_CONFIG.Replace("\", "/") & "/lockedfiles.ini").Trim())
+        m.AnalizarAhora()
+        m.LISTA_ORIGEN.Sort(m.cruta, ComponentModel.ListSortDirection.Ascending)
+        m.seleccionar_fila(m.clock_imagen.Index, 2)
+        Assert.False(sistema.estaBloqueado(RAIZ & "/1/sub/c.txt"))
 
         Clic(m.OPC_MODE_READONLY)
         Assert.True(sistema.GetReadOnlyMode())
@@ -146,6 +150,7 @@ Public Class ProyectoTests
                   p.CFG_BACKUP.Checked = False
                   p.CFG_ORDER_DATE3.Checked = True
                   p.CFG_EXTENSIONES_PREDEFINIDAS_IN.SelectedItem = "java jsl"
+                  p.CFG_EXTENSIONES_PREDEFINIDAS_IN.SelectedItem = "js css json xml xsd xslt"
                   p.CFG_EXTENSIONES_OUT.Text = "log"
                   p.aceptar()
                   Return True
@@ -161,7 +166,7 @@ Public Class ProyectoTests
         Assert.False(cfgParameters.USE_CONTENIDO)
         Assert.False(cfgParameters.USE_BACKUP)
         Assert.Equal(3, cfgParameters.ORDER_DATE)
-        Assert.Equal("java jsl", cfgParameters.EXTENSIONES_SI)
+        Assert.Equal("java jsl js css json xml xsd xslt", cfgParameters.EXTENSIONES_SI)
         Assert.Equal("log", cfgParameters.EXTENSIONES_NO)
         m.Dispose()
     End Sub

@@ -4,14 +4,20 @@
 Public Class ServidorTests
 
     ''' <summary>
-    ''' Job 21: a newer version is offered with an active link; the same version is up to date.
+    ''' Job 21: a newer version is offered with an active link, and the notice changes on main's own
+    ''' thread when the check runs on its thread; the same version is up to date.
     ''' </summary>
     <Fact>
     Public Sub Actualizar_AvisaDeVersionNuevaYDeVersionIgual()
         Limpiar()
         Using servidor As New ServidorVendor()
             Dim m As main = NuevoMain()
-            m.actualizar()
+            Dim ventana As IntPtr = m.Handle
+            Dim otroHilo As Boolean = False
+            AddHandler m.aviso_update.TextChanged, Sub() otroHilo = otroHilo Or m.InvokeRequired
+            m.actualizarAsyn()
+            EsperarActualizacion(m)
+            Assert.False(otroHilo)
             Assert.Equal(idioma.getVALOR(59) & " (1.5) " & idioma.getVALOR(60), m.aviso_update.Text)
             Assert.Equal("on", m.aviso_update.Tag)
             Assert.Equal(Color.RoyalBlue, m.pupdates.FillColor)
