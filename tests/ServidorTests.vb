@@ -4,8 +4,8 @@
 Public Class ServidorTests
 
     ''' <summary>
-    ''' Job 21: a newer version is offered with an active link, and the notice changes on main's own
-    ''' thread when the check runs on its thread; the same version is up to date.
+    ''' Job 21: a newer version is offered with an active link, and a check on the update thread
+    ''' changes the notice on main's thread; the same version is up to date.
     ''' </summary>
     <Fact>
     Public Sub Actualizar_AvisaDeVersionNuevaYDeVersionIgual()
