@@ -8,11 +8,8 @@ Public Class CheckMD5
         Dim md5str As String
 
         Try
-            ' Hashes decoded text, not raw bytes; a byte order mark overrides the default
-            ' encoding.
-            Dim objReader As New System.IO.StreamReader(f, System.Text.Encoding.Default, True)
-            md5str = CheckMD5.getMD5CODEfromSTRING(objReader.ReadToEnd())
-            objReader.Close()
+            ' Hashes the raw bytes, so files that differ in any byte get different hashes.
+            md5str = BitConverter.ToString(System.Security.Cryptography.MD5.Create().ComputeHash(System.IO.File.ReadAllBytes(f))).Replace("-", "")
             Return md5str
 
         Catch e As Exception
@@ -28,8 +25,8 @@ Public Class CheckMD5
             Dim hash As Byte()
             Dim StringBuilder As New System.Text.StringBuilder()
             Dim md5calc As System.Security.Cryptography.MD5 = System.Security.Cryptography.MD5.Create()
-            ' Non-ASCII characters encode as '?' before hashing.
-            hash = md5calc.ComputeHash(Encoding.ASCII.GetBytes(str))
+            ' UTF-8 keeps every character apart; ASCII text hashes as its own bytes.
+            hash = md5calc.ComputeHash(Encoding.UTF8.GetBytes(str))
             For i As Integer = 0 To hash.Length - 1
                 ' Two uppercase hex digits per byte, so 16 bytes give 32 characters.
                 StringBuilder.Append(hash(i).ToString("X2"))

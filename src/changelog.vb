@@ -63,10 +63,14 @@ Public Class changelog
                 c = c.Replace("HONEYDEW", "BEIGE")
                 c = c.Replace("YELLOWGREEN", "GOLD")
 
-                ' False overwrites the cache, written in the system's default ANSI code page.
-                Dim f As New System.IO.StreamWriter(sistema.f_log_file, False, System.Text.Encoding.Default)
-                f.WriteLine(c)
-                f.Close()
+                ' False overwrites the cache, written in UTF-8 with a byte order mark, so every
+                ' character of the page survives and the browser reads it as UTF-8.
+                Dim f As New System.IO.StreamWriter(sistema.f_log_file, False, System.Text.Encoding.UTF8)
+                Try
+                    f.WriteLine(c)
+                Finally
+                    f.Close()
+                End Try
             End If
         Catch ex As Exception
 

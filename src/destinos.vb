@@ -44,7 +44,7 @@ Public Class destinos
                 MsgBox(idioma.getVALOR(159), MsgBoxStyle.Exclamation, idioma.getVALOR(105))
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, idioma.getVALOR(105))
         End Try
     End Sub
 

@@ -83,12 +83,11 @@ Public Class excludedirs
     End Sub
 
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
-        ' The saved list is reloaded before the question, so unsaved edits are lost whichever
-        ' answer is given.
-        Call cargarDirectoriosExcluidos()
         '-----------------------------
         If MsgBox(idioma.getVALOR(242), MsgBoxStyle.YesNo, idioma.getVALOR(105)) = MsgBoxResult.Yes Then
-            ' Only Yes closes the dialog; No leaves it open.
+            ' Only Yes drops the edits, reloading the saved list, and closes the dialog; No leaves
+            ' it open with the edits.
+            Call cargarDirectoriosExcluidos()
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         End If
         '-----------------------------

@@ -68,13 +68,14 @@ Public Class idioma
         Dim idio As New SortedDictionary(Of Integer, String)
         Dim clav As Integer
         Dim valor As String
+        Dim streamReader As StreamReader = Nothing
         Try
             ' The path is built by plain concatenation, so d_LANGUAGES must end with a path
             ' separator. For example, the name "English" opens d_LANGUAGES & "English.lang".
             ' Encoding.Default with BOM detection reads a file with a byte-order mark in that
             ' encoding, and anything else in the system ANSI code page. This is the same encoding
             ' generarIdiomaDef writes with.
-            Dim streamReader As New StreamReader(sistema.d_LANGUAGES & IDIOMA_ACTUAL & ".lang", Text.Encoding.Default, True)
+            streamReader = New StreamReader(sistema.d_LANGUAGES & IDIOMA_ACTUAL & ".lang", Text.Encoding.Default, True)
             While (streamReader.EndOfStream = False)
                 ' Each entry must fit on one line, in the form key=text. A text holding '=' splits
                 ' into more than two parts and is silently dropped. For example, "5=a=b" gives
@@ -94,6 +95,8 @@ Public Class idioma
             End While
             streamReader.Close()
         Catch ex As Exception
+            ' A line that throws skips the Close above, so the file is closed here.
+            If streamReader IsNot Nothing Then streamReader.Close()
             ' The warning language follows idioma_general, not the file that failed. Any value
             ' other than exactly "ES" gets the English message.
             If (idioma_general = "ES") Then

@@ -26,6 +26,10 @@ Public Class logreader
                 ORIGEN_PATH = ORIGEN_TXT
 
             Catch ex As Exception
+                ' An unreadable log leaves no list or origin either, so the actions are hidden.
+                btnLoadDir.Visible = False
+                btnGenFiles.Visible = False
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, idioma.getVALOR(105))
             End Try
         Else
             ' With no log file there is no list or origin to work with, so both actions are
@@ -122,7 +126,9 @@ Public Class logreader
             Next
             log.Close()
         Catch ex As Exception
-
+            ' Without the list nothing was copied, so the folder is not opened.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, idioma.getVALOR(105))
+            Exit Sub
         End Try
 
         Process.Start(DIR_RECOPILATION)

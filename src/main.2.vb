@@ -101,7 +101,16 @@ Partial Public Class main
     Public Sub inicializar_threads()
         Control.CheckForIllegalCrossThreadCalls = False
         thread_updater = New System.Threading.Thread(AddressOf thread_update)
+        hilo_ui = System.Threading.Thread.CurrentThread
+        contexto_ui = New WindowsFormsSynchronizationContext()
     End Sub
+
+    ''' <summary>
+    ''' The thread that starts the checks, and its message queue, which mensaje_update hands the
+    ''' notice to even before main has its window.
+    ''' </summary>
+    Private hilo_ui As System.Threading.Thread
+    Private contexto_ui As System.Threading.SynchronizationContext
 
     Public Sub thread_update()
         Me.actualizar()
@@ -137,10 +146,12 @@ Partial Public Class main
                 x = data.ToString.Replace(",", ".").Split(".")
                 Dim xactual() As String = sistema.version_actual.ToString.Replace(",", ".").Split(".")
 
-                Dim vr1 As String = ""
+                ' The major parts are numbers, so 10 is newer than 9; the minor parts stay text,
+                ' compared as the decimals they are (1.10 is older than 1.9).
+                Dim vr1 As Integer = 0
                 Dim vr2 As String = ""
 
-                Dim va1 As String = ""
+                Dim va1 As Integer = 0
                 Dim va2 As String = ""
 
                 ' A version with no fractional part, such as 5, yields one part, and its minor
@@ -207,8 +218,8 @@ Partial Public Class main
     ''' The Tag set here is what lnkUpdate reads to decide between checking again and downloading.
     ''' </summary>
     Public Sub mensaje_update(ByVal mensaje As String, ByVal color_panel As Color, ByVal activo As Boolean)
-        ' From the update thread the work is handed to main's UI thread, once main has its window.
-        If Me.InvokeRequired Then Me.BeginInvoke(New Action(Of String, Color, Boolean)(AddressOf mensaje_update), mensaje, color_panel, activo) : Exit Sub
+        ' From the update thread the work is handed to main's UI thread, with or without its window.
+        If System.Threading.Thread.CurrentThread IsNot hilo_ui Then contexto_ui.Post(Sub(s) mensaje_update(mensaje, color_panel, activo), Nothing) : Exit Sub
         Try
             pupdates.FillColor = color_panel
             pupdates.Refresh()

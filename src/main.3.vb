@@ -415,10 +415,11 @@ RETORNO:
     Public Function DestinoEnOrigen() As Boolean
         Dim DIR_ORIGEN As String = origen.Text.ToLower
         Dim DIR_DESTINO As String = destino.Text.ToLower
-        ' This is a case-insensitive text prefix test, not a folder check. For example, origin
-        ' "c:\data" and destination "c:\data\out" give True. Equal paths and empty boxes always
-        ' give False, so callers test equality and emptiness separately.
-        Dim result As Boolean = DIR_ORIGEN <> DIR_DESTINO And DIR_ORIGEN <> "" And DIR_DESTINO <> "" And DIR_DESTINO.StartsWith(DIR_ORIGEN)
+        ' This is a case-insensitive text prefix test that ends at a separator. For example, origin
+        ' "c:\data" and destination "c:\data\out" give True, but "c:\data2" gives False. Equal
+        ' paths and empty boxes always give False, so callers test equality and emptiness
+        ' separately.
+        Dim result As Boolean = DIR_ORIGEN <> DIR_DESTINO And DIR_ORIGEN <> "" And DIR_DESTINO <> "" And DIR_DESTINO.Replace("/", "\").StartsWith(DIR_ORIGEN.Replace("/", "\").TrimEnd("\"c) & "\")
 
         If result = True Then
             Return True

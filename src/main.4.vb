@@ -17,9 +17,9 @@ Partial Public Class main
         ' scan is attempted.
         If origen.Text.StartsWith("\\") And Not My.Computer.Network.IsAvailable Then Exit Sub
 
-        ' Empty paths or a source equal to the target, ignoring case, end the call before any
-        ' other work.
-        If origen.Text = "" Or destino.Text = "" Or origen.Text.ToLower = destino.Text.ToLower Then Exit Sub
+        ' Empty paths end the call before any other work; a source equal to the target is warned
+        ' about below.
+        If origen.Text = "" Or destino.Text = "" Then Exit Sub
 
         Try
 
@@ -266,12 +266,11 @@ Partial Public Class main
 
 
                                         Dim arch_inf_origen As New FileInfo(arch_nombre_origen)
-                                        ' The Double is turned into text and cut to 5 characters,
-                                        ' not rounded. 1536 bytes gives "1.5 KB", 126976 bytes
-                                        ' (124 exactly) gives "124 KB", and 10485760 bytes gives
-                                        ' "10240 KB".
-                                        Dim o_size As String = arch_inf_origen.Length / 1024
-                                        If o_size.Length > 5 Then o_size = o_size.Substring(0, 5)
+                                        ' The Double keeps all its whole digits and at most 3
+                                        ' decimals. 1536 bytes gives "1.5 KB", 126976 bytes (124
+                                        ' exactly) gives "124 KB", and 104857600 bytes gives
+                                        ' "102400 KB".
+                                        Dim o_size As String = Format(arch_inf_origen.Length / 1024, "0.###")
                                         o_size = o_size & " KB"
 
 
@@ -459,8 +458,7 @@ Partial Public Class main
                                                 Dim arch_nombre_destino As String = arch2.FullName
                                                 Dim arch_dif_destino As Boolean = False
                                                 Dim arch_inf_destino As New FileInfo(arch_nombre_destino)
-                                                Dim d_size As String = arch_inf_destino.Length / 1024
-                                                If d_size.Length > 5 Then d_size = d_size.Substring(0, 5)
+                                                Dim d_size As String = Format(arch_inf_destino.Length / 1024, "0.###")
                                                 d_size = d_size & " KB"
 
 
@@ -514,11 +512,12 @@ Partial Public Class main
             End If
 
         Catch ex As Exception
-
+            ' For example a subfolder that cannot be read stops the listing; the lists stay partial.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, idioma.getVALOR(105))
         End Try
 
-        ' Every Exit Sub in the Try comes before GUI(False), and every exception is swallowed, so
-        ' once the UI is disabled this block always runs and re-enables it.
+        ' Every Exit Sub in the Try comes before GUI(False), and every exception is shown and
+        ' caught, so once the UI is disabled this block always runs and re-enables it.
         seleccionarFilaCompleta(0, False)
 
         ' Setting None then Vertical makes the grid recompute its scroll bar after the bulk row

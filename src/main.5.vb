@@ -196,6 +196,7 @@ Partial Public Class main
                     AÑO_FILTRADO_2 = selFecha.AÑO_2.Text
 
                     evalGUI()
+                    selFecha.Dispose()
 
                     If cfgParameters.AUTO_ANALYZE Then
                         AnalizarAhora()
@@ -204,6 +205,7 @@ Partial Public Class main
                     Exit Do
                 Else
                     forzarIntervalo.Tag = "FALSE"
+                    selFecha.Dispose()
                 End If
             End If
         Loop
@@ -508,6 +510,8 @@ Partial Public Class main
         Dim SELECTED As Integer = contarSeleccionados()
         Dim FALLOS As Integer = 0
         Dim LOCKED As Integer = 0
+        ' The selected rows handled so far, shown against SELECTED.
+        Dim PROCESADOS As Integer = 0
 
         If ESTADO_1 And ESTADO_2 Then
 
@@ -564,9 +568,10 @@ Partial Public Class main
                         ' DIVISOR.
                         If fallosIDX Mod DIVISOR <> 0 Then Application.DoEvents()
 
-                        estado.Text = idioma.getVALOR(195) & " (" & fallosIDX & "/" & SELECTED & ").."
+                        PROCESADOS += 1
+                        estado.Text = idioma.getVALOR(195) & " (" & PROCESADOS & "/" & SELECTED & ").."
 
-                        Progreso(fallosIDX, SELECTED)
+                        Progreso(PROCESADOS, SELECTED)
                     Else
                         ' Locked rows stay counted in SELECTED, so they are part of the SELECTED -
                         ' FALLOS figure.

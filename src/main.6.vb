@@ -485,11 +485,13 @@ Partial Public Class main
 
                 'anilizo si fecha destino es menor o mayor
 
-                Dim TIME_Origen As DateTime = INFO_DESTINO.LastWriteTime        'fecha del origen ultima modificacion
+                Dim TIME_Origen As DateTime = INFO_ORIGEN.LastWriteTime        'fecha del origen ultima modificacion
                 Dim TIME_Destino As DateTime = INFO_DESTINO.LastWriteTime        'fecha del destino ultima modificacion
 
+                ' Only a source newer than its destination is copied; a missing destination reads as
+                ' 1601, so it always is.
                 Dim RESTA_FECHAS = TIME_Origen - TIME_Destino
-                Dim CONDICION As Boolean = (RESTA_FECHAS.TotalDays <= 1)
+                Dim CONDICION As Boolean = (RESTA_FECHAS.TotalDays > 0)
 
                 If CONDICION Then
 

@@ -141,9 +141,11 @@ Partial Public Class main
                     posicionArchivoAntiguo = CInt(IIf(nombreAntiguo <> "", existeArchivoEnLista(nombreAntiguo), -1))
 
                     ' A rename queues the old path, and its row is dropped here so the file does
-                    ' not appear under both names.
+                    ' not appear under both names. The rows below it move up, so the new path's
+                    ' row is looked up again.
                     If posicionArchivoAntiguo <> (-1) Then
                         LISTA_ORIGEN.Rows.RemoveAt(posicionArchivoAntiguo)
+                        posicionArchivoOrigen = existeArchivoEnLista(archivoRevision)
                     End If
 
                     If My.Computer.FileSystem.FileExists(archivoRevision) = True Then
@@ -165,13 +167,11 @@ Partial Public Class main
                         End If
 
                         Dim ARCHIVOLECTURA As New System.IO.FileInfo(archivoRevision)
-                        ' The size is a Double in KB, cut to 5 characters before " KB" is added.
-                        ' For example, 10000 bytes is 9.765625, shown as "9.765 KB", and 2048
-                        ' bytes is "2 KB". CStr uses the current culture's decimal separator.
-                        Dim TAMANO As String = CStr(ARCHIVOLECTURA.Length / 1024) 'KB
-                        If TAMANO.Length > 5 Then
-                            TAMANO = TAMANO.Substring(0, 5)
-                        End If
+                        ' The size in KB keeps all its whole digits and at most 3 decimals. For
+                        ' example, 10000 bytes is 9.765625, shown as "9.766 KB", 2048 bytes is "2 KB"
+                        ' and 104857600 bytes "102400 KB". Format uses the current culture's decimal
+                        ' separator.
+                        Dim TAMANO As String = Format(ARCHIVOLECTURA.Length / 1024, "0.###") 'KB
                         TAMANO &= " KB"
 
                         LISTA_ORIGEN.Item(clock_imagen.Index, posicionArchivoLista).Value = iLCK0.Image
@@ -317,26 +317,33 @@ Partial Public Class main
                 ' The file is overwritten, not appended. Encoding.Default is the system ANSI code
                 ' page, the same one the loader reads with.
                 Dim SW As New IO.StreamWriter(RUTA1, False, System.Text.Encoding.Default)
-                Do While i < origen.Items.Count
-                    SW.WriteLine(origen.Items(i).ToString.ToUpper)
-                    i += 1
-                Loop
-                SW.Close()
+                Try
+                    Do While i < origen.Items.Count
+                        SW.WriteLine(origen.Items(i).ToString.ToUpper)
+                        i += 1
+                    Loop
+                Finally
+                    SW.Close()
+                End Try
             Catch ex As Exception
-
+                ' The user was told the entry was kept, so a failed save is shown too.
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, idioma.getVALOR(105))
             End Try
             ' Each list is written in its own Try, so a failure on the first file does not stop
             ' the second from being saved.
             Try
                 Dim i As Integer = 0
                 Dim SW As New IO.StreamWriter(RUTA2, False, System.Text.Encoding.Default)
-                Do While i < destino.Items.Count
-                    SW.WriteLine(destino.Items(i).ToString.ToUpper)
-                    i += 1
-                Loop
-                SW.Close()
+                Try
+                    Do While i < destino.Items.Count
+                        SW.WriteLine(destino.Items(i).ToString.ToUpper)
+                        i += 1
+                    Loop
+                Finally
+                    SW.Close()
+                End Try
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, idioma.getVALOR(105))
             End Try
         End If
     End Sub

@@ -496,7 +496,7 @@ Public Class panelconfig
         ' Shown modally; its result is not read here.
         Dim ed As New excludedirs
         ed.ShowDialog()
-
+        ed.Dispose()
     End Sub
 
 End Class

@@ -160,7 +160,9 @@ Public Class proyectos
         If disponibles.Text <> "" Then
             ' d_PROJECTS is joined directly to the name, so it has to end with a separator.
             Dim proyectopath As String = d_PROJECTS & disponibles.Text & "\"
-            If My.Computer.FileSystem.DirectoryExists(proyectopath) Then
+            ' Only a folder directly below d_PROJECTS is a project; a name such as ".." would reach
+            ' a folder outside it.
+            If My.Computer.FileSystem.DirectoryExists(proyectopath) AndAlso IO.Path.GetDirectoryName(IO.Path.GetFullPath(proyectopath).TrimEnd("\"c, "/"c)) = IO.Path.GetFullPath(d_PROJECTS).TrimEnd("\"c, "/"c) Then
                 Dim resultado As MsgBoxResult = MsgBox(getVALOR(249) & vbCr & vbCr & getVALOR(250), vbYesNo, getVALOR(105))
                 If resultado = MsgBoxResult.Yes Then
                     Try

@@ -134,6 +134,11 @@ Public Class selector
             Dim V2 As Integer = AÑO_2.SelectedIndex
             AÑO_1.SelectedIndex = V2
             AÑO_2.SelectedIndex = V1
+            ' The months go with their years.
+            V1 = MES_1.SelectedIndex
+            V2 = MES_2.SelectedIndex
+            MES_1.SelectedIndex = V2
+            MES_2.SelectedIndex = V1
         End If
 
         EVALUANDO = False

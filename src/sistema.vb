@@ -279,10 +279,11 @@ Public Class sistema
         ' but a path ending in "/\" keeps its "/".
         If path <> "" Then
             Dim rpath As String = StrReverse(path)
-            While (rpath(0) = "/")
+            ' A path made only of separators ends empty.
+            While (rpath <> "" AndAlso rpath(0) = "/")
                 rpath = rpath.Substring(1)
             End While
-            While (rpath(0) = "\")
+            While (rpath <> "" AndAlso rpath(0) = "\")
                 rpath = rpath.Substring(1)
 
             End While
@@ -303,7 +304,7 @@ Public Class sistema
     'PASO 1
     'elimina de un nombre de proyecto los caracteres ilegales
     Public Shared Sub adecuarNombreProyecto(ByRef n As String)
-        ' Reserved device names are checked before trimming and underscoring. Example: "  My
+        ' Reserved device names are checked after trimming and before underscoring. Example: "  My
         ' Proj?" becomes "MY_PROJ". A result of "" means the name is unusable.
         n = n.ToLower
         n = n.Replace("/", "")
@@ -315,6 +316,7 @@ Public Class sistema
         n = n.Replace(">", "")
         n = n.Replace("|", "")
         n = n.Replace(Chr(34), "")
+        n = Trim(n)
         If n = "aux" Or n = "prn" Or n = "con" Or n = "nul" Then
             n = ""
         End If
@@ -1088,6 +1090,7 @@ Load_IDIOMA:
 
 
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, idioma.getVALOR(105))
             End Try
         End If
     End Sub

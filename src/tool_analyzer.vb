@@ -105,7 +105,8 @@ Partial Public Class tool_analyzer
             ' -----
             Return True
         Catch ex As Exception
-
+            ' The caller opens the form anyway, so the reason is shown here.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, getVALOR(105))
         End Try
         Return False
     End Function

@@ -226,13 +226,10 @@ Public Class tool_comparar
 
             Try
                 Dim infoF As New FileInfo(ARCHIVO_CARGADO_1)
-                ' The size is a Double in KB cut to five characters, not rounded. For example,
-                ' 1000 bytes gives 0.9765625, shown as "0.976 KB", and 1536 bytes gives "1.5 KB".
-                Dim SIZE As String = (infoF.Length / 1024)
-
-                If SIZE.Length > 5 Then
-                    SIZE = SIZE.Substring(0, 5)
-                End If
+                ' The size is a Double in KB with all its whole digits and at most 3 decimals. For
+                ' example, 1000 bytes gives 0.9765625, shown as "0.977 KB", and 1536 bytes gives
+                ' "1.5 KB".
+                Dim SIZE As String = Format(infoF.Length / 1024, "0.###")
 
                 SIZE += " KB"
 
@@ -264,11 +261,7 @@ Public Class tool_comparar
 
             Try
                 Dim infoF As New FileInfo(ARCHIVO_CARGADO_2)
-                Dim SIZE As String = (infoF.Length / 1024)
-
-                If SIZE.Length > 5 Then
-                    SIZE = SIZE.Substring(0, 5)
-                End If
+                Dim SIZE As String = Format(infoF.Length / 1024, "0.###")
 
                 SIZE += " KB"
 
@@ -292,7 +285,7 @@ Public Class tool_comparar
 
         End If
 
-        ' Sizes are compared as display text, so only the five kept characters count.
+        ' Sizes are compared as display text, so only the 3 kept decimals count.
         If Me.SIZE_F1.Text = Me.SIZE_F2.Text Then
             Me.SIZE_F1.ForeColor = Color.Black
             Me.SIZE_F2.ForeColor = Color.Black
@@ -390,6 +383,12 @@ Public Class tool_comparar
                             contenido1.SelectionColor = COLOR_FC_ER
                             contenido2.SelectionBackColor = COLOR_BG_ER
                             contenido2.SelectionColor = COLOR_FC_ER
+                        Else
+                            ' Equal lines lose a mark left by an earlier comparison.
+                            contenido1.SelectionBackColor = COLOR_BG_OK
+                            contenido1.SelectionColor = COLOR_FC_OK
+                            contenido2.SelectionBackColor = COLOR_BG_OK
+                            contenido2.SelectionColor = COLOR_FC_OK
                         End If
 
                     Catch ex As Exception
@@ -438,6 +437,11 @@ Public Class tool_comparar
                             contenido1.SelectionColor = COLOR_FC_ER
                             contenido2.SelectionBackColor = COLOR_BG_ER
                             contenido2.SelectionColor = COLOR_FC_ER
+                        Else
+                            contenido1.SelectionBackColor = COLOR_BG_OK
+                            contenido1.SelectionColor = COLOR_FC_OK
+                            contenido2.SelectionBackColor = COLOR_BG_OK
+                            contenido2.SelectionColor = COLOR_FC_OK
                         End If
 
                     Catch ex As Exception

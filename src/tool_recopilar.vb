@@ -124,9 +124,9 @@ Public Class tool_recopilar
 
                 If Not COPIAR_ESTOS_ARCHIVOS.Contains(i) Then
                     COPIAR_ESTOS_ARCHIVOS.Add(i)
-                    ' This check ignores case. Each path is counted once, as the list rebuilt
-                    ' below keeps it once.
-                    If i.ToLower.Contains(dirCorte.ToLower) Or (i = "") Then
+                    ' This check ignores case and needs the path to start with the base folder and
+                    ' a separator. Each path is counted once, as the list rebuilt below keeps it once.
+                    If i.ToLower.Replace("/", "\").StartsWith(dirCorte.ToLower.Replace("/", "\").TrimEnd("\"c) & "\") Or (i = "") Then
                         nf += 1
                     End If
                 End If
@@ -155,7 +155,7 @@ Public Class tool_recopilar
 
 
 
-        ' Every kept path must contain the base folder. Otherwise nothing is created or copied.
+        ' Every kept path must lie below the base folder. Otherwise nothing is created or copied.
         If nf <> lista.Lines.Length Then
             dCORTE.BackColor = Color.Firebrick
             dCORTE.ForeColor = Color.White
@@ -178,11 +178,12 @@ Public Class tool_recopilar
         My.Computer.FileSystem.CreateDirectory(d_ENVIO)
         My.Computer.FileSystem.CreateDirectory(dcab)
 
+        ' This field lives as long as the form, so it is emptied first: a second generation in the
+        ' same window copies and lists only its own entries.
+        ARCHIVOS_MODIFICADOS.Clear()
         For Each li As String In lista.Lines
 
             If My.Computer.FileSystem.FileExists(li) Then
-                ' This field lives as long as the form. A second generation in the same window
-                ' copies and lists the earlier entries again.
                 ARCHIVOS_MODIFICADOS.Add(li)
             End If
         Next
@@ -196,10 +197,10 @@ Public Class tool_recopilar
             For Each s As String In ARCHIVOS_MODIFICADOS
                 Try
 
-                    ' The relative path comes from removing the base folder text, and this removal
-                    ' is case-sensitive. For example, with base "C:\proj\", "C:\proj\src\a.vb"
-                    ' goes to dcab & "\src\a.vb".
-                    Dim ef As String = dcab & "\" & s.Replace(dirCorte, "")
+                    ' The relative path comes from cutting the base folder off the front, whatever
+                    ' its case. For example, with base "C:\proj\", "C:\proj\src\a.vb" goes to dcab &
+                    ' "\src\a.vb".
+                    Dim ef As String = dcab & "\" & s.Substring(dirCorte.Length)
                     My.Computer.FileSystem.CopyFile(s, ef, True)
 
                     ' A path is listed only after its copy succeeds. A failed copy is skipped
@@ -211,10 +212,12 @@ Public Class tool_recopilar
             w.Close()
 
         Catch ex As Exception
-
+            ' Without the list nothing was copied, so the folder is not opened.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, GalnoTec.idioma.getVALOR(105))
+            Exit Sub
         End Try
 
-        ' The folder opens even when writing the list or copying failed.
+        ' The folder opens even when copying a file failed.
         Process.Start(d_ENVIO)
 
     End Sub
@@ -282,7 +285,7 @@ Public Class tool_recopilar
 
         If lista.Text <> "" Then
 
-            If MsgBox(GalnoTec.idioma.getVALOR(229) & vbCr & vbCr & GalnoTec.idioma.getVALOR(230), MsgBoxStyle.YesNo, GalnoTec.idioma.getVALOR(105)) = MsgBoxResult.Yes Then
+            If MsgBox(GalnoTec.idioma.getVALOR(229).Replace("##CHR13", vbCr & vbCr) & vbCr & vbCr & GalnoTec.idioma.getVALOR(230), MsgBoxStyle.YesNo, GalnoTec.idioma.getVALOR(105)) = MsgBoxResult.Yes Then
                 lista.Text = ""
                 Me.cargarArchivo(True)
             Else
@@ -311,8 +314,8 @@ Public Class tool_recopilar
             Try
 
                 Dim d As New DirectoryInfo(fbd.SelectedPath)
-                ' An exception while reading any subfolder aborts the whole load, and the empty
-                ' Catch below swallows it silently.
+                ' An exception while reading any subfolder aborts the whole load, and the Catch
+                ' below shows it.
                 Dim fis As FileInfo() = d.GetFiles("*.*", SearchOption.AllDirectories)
 
                 Dim files As New ArrayList
@@ -339,7 +342,7 @@ Public Class tool_recopilar
 
 
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, idioma.getVALOR(105))
             End Try
         End If
 
@@ -390,9 +393,9 @@ Public Class tool_recopilar
                     files.Sort()
 
                     For Each ff As String In files
-                        ' This is a substring test, not a line test. "C:\p\a.vb" is skipped if
-                        ' "C:\p\a.vbx" is already listed.
-                        If Not lista.Text.Contains(ff) Then
+                        ' This is a line test, so "C:\p\a.vb" is added even if "C:\p\a.vbx" is
+                        ' already listed.
+                        If Not lista.Lines.Contains(ff) Then
                             ' When the box starts empty this leaves a blank first line. Generation
                             ' drops it because no file exists at that path.
                             lista.Text &= vbLf & ff

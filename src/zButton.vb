@@ -370,6 +370,9 @@ Imports System.Timers
         UseCompatibleTextRendering = True
         GlowTimer.Interval = _GlowSpeed
         UnGlowTimer.Interval = _GlowSpeed
+        ' The ticks change GlowInt and repaint, so they run on the button's own thread.
+        GlowTimer.SynchronizingObject = Me
+        UnGlowTimer.SynchronizingObject = Me
     End Sub
 
 #Region "On Paint"
@@ -548,6 +551,7 @@ Imports System.Timers
         If FILL = True Then
             Dim b As New SolidBrush(p.Color)
             g.FillPath(b, gp)
+            b.Dispose()
         End If
 
         ' Drawn over the solid fill, so with both set the gradient is what shows.
@@ -560,6 +564,7 @@ Imports System.Timers
             Dim rec As New RectangleF(0, 0, Me.Width, Me.Height + _GradientStrength)
             Dim lgpbrush As New LinearGradientBrush(rec, Color.FromArgb(_ThemeOpacity, _ThemeColor), Color.FromArgb(_ThemeOpacity, _GradientColor), _GradientDirection)
             g.FillPath(lgpbrush, gp)
+            lgpbrush.Dispose()
         End If
 
         gp.Dispose()

@@ -5,7 +5,7 @@ Public Class AnalisisTests
 
     ''' <summary>
     ''' Job 4: three statuses, the destination-only file in the second list, *bin* left out; the
-    ''' "until today" mode analyses the list again.
+    ''' "until today" mode analyses the list again; a subfolder that cannot be read is reported.
     ''' </summary>
     <Fact>
     Public Sub Analizar_ListaNuevoModificadoIgualYSoloDestino()
@@ -17,6 +17,18 @@ Public Class AnalisisTests
         Assert.Equal(1, m.CONT_NUEVOS)
         Assert.Equal(1, m.CONT_MODIFICADOS)
         Assert.Equal(1, m.CONT_IGUALES)
+
+        ' Folders nested past the system's path length cannot be listed.
+        Dim profundo As String = RAIZ & "/1/" & New String("d"c, 250)
+        Process.Start("python3", "-c ""import os; os.chdir('" & RAIZ & "/1'); [(os.mkdir('d' * 250), os.chdir('d' * 250)) for i in range(20)]""").WaitForExit()
+        Dim mensajes As New List(Of String)
+        Pasos(Responder("OK", mensajes))
+        Try
+            m.AnalizarAhora()
+        Finally
+            Process.Start("rm", "-rf " & profundo).WaitForExit()
+        End Try
+        Assert.Single(mensajes)
         m.Dispose()
     End Sub
 
@@ -46,6 +58,15 @@ Public Class AnalisisTests
         Assert.Single(Directory.GetFiles(sistema.d_LOGS.Replace("\", "/"), "LOG.*.txt"))
         Assert.Contains(RAIZ & "/2/sub/c.txt", log)
         Assert.Equal({"a.txt=IGUAL", "sub/b.txt=IGUAL", "sub/c.txt=IGUAL"}, Filas(m))
+
+        ' Without copyAll only a source newer than its destination is copied.
+        File.WriteAllText(RAIZ & "/2/a.txt", "newer")
+        File.SetLastWriteTime(RAIZ & "/1/a.txt", Now.AddDays(-3))
+        m.copiarArchivo(RAIZ & "/1/a.txt", "", False)
+        Assert.Equal("newer", File.ReadAllText(RAIZ & "/2/a.txt"))
+        File.SetLastWriteTime(RAIZ & "/1/a.txt", Now.AddDays(3))
+        m.copiarArchivo(RAIZ & "/1/a.txt", "", False)
+        Assert.Equal("one", File.ReadAllText(RAIZ & "/2/a.txt"))
         m.Dispose()
     End Sub
 

@@ -89,12 +89,18 @@ Public Class HerramientasTests
     End Sub
 
     ''' <summary>
-    ''' Job 13: Tools > Compare files, with two files picked in the file dialogs.
+    ''' Job 13: Tools > Compare files, with two files picked in the file dialogs; a differing line is
+    ''' marked, and unmarked once an equal file is picked.
     ''' </summary>
     <Fact>
     Public Sub ComparadorDelMenu_DosArchivosElegidos()
         Dim m As main = MainAnalizado()
         Dim r As New List(Of String)
+        Dim marcas As New List(Of String)
+        Dim marca = Function(t As tool_comparar)
+                        t.contenido1.Select(0, 1)
+                        Return t.contenido1.SelectionBackColor.Name
+                    End Function
         Pasos(Function()
                   Dim t = Abierto(Of tool_comparar)()
                   If t Is Nothing OrElse Not t.Visible Then Return False
@@ -106,17 +112,34 @@ Public Class HerramientasTests
                   If Not t.MD5_F1.Text.StartsWith("MD5: [") Then Return False
                   t.BeginInvoke(New Action(Sub() Clic(t.btnSel2)))
                   Return True
-              End Function, Dialogo(RAIZ & "/2/sub/c.txt"), LeerComparador(r))
+              End Function, Dialogo(RAIZ & "/2/sub/c.txt"),
+              Function()
+                  Dim t = Abierto(Of tool_comparar)()
+                  If t.MD5_F2.Text <> "MD5: [" & CheckMD5.getMD5CODEfromSTRING("old") & "]" Then Return False
+                  r.AddRange({t.MD5_F1.Text, t.MD5_F2.Text, t.pfile1.FillColor.Name})
+                  marcas.Add(marca(t))
+                  t.BeginInvoke(New Action(Sub() Clic(t.btnSel2)))
+                  Return True
+              End Function, Dialogo(RAIZ & "/1/sub/b.txt"),
+              Function()
+                  Dim t = Abierto(Of tool_comparar)()
+                  If t.MD5_F2.Text <> t.MD5_F1.Text Then Return False
+                  marcas.Add(marca(t))
+                  t.DialogResult = DialogResult.OK
+                  Return True
+              End Function)
         m.mTOOLCOMPARER.PerformClick()
         Assert.Equal("MD5: [" & CheckMD5.getMD5CODEfromSTRING("changed") & "]", r(0))
         Assert.Equal("MD5: [" & CheckMD5.getMD5CODEfromSTRING("old") & "]", r(1))
         Assert.Equal("Pink", r(2))
+        Assert.Equal({"Maroon", "White"}, marcas)
         m.Dispose()
     End Sub
 
     ''' <summary>
     ''' Job 14: the collector copies the listed files under RECOPILATION with their paths below the
-    ''' base folder and writes the list beside them, each file once, in one click.
+    ''' base folder and writes the list beside them, each file once, in one click; a second
+    ''' collection in the same window holds only its own files.
     ''' </summary>
     <Fact>
     Public Sub Recopilar_CopiaConRutasYEscribeLaLista()
@@ -132,6 +155,12 @@ Public Class HerramientasTests
                       t.generarArchivos()
                   Catch ex As ComponentModel.Win32Exception
                   End Try
+                  t.dCORTE.Text = RAIZ & "/1/sub"
+                  t.lista.Text = RAIZ & "/1/sub/b.txt"
+                  Try
+                      t.generarArchivos()
+                  Catch ex As ComponentModel.Win32Exception
+                  End Try
                   t.DialogResult = DialogResult.OK
                   Return True
               End Function)
@@ -142,6 +171,8 @@ Public Class HerramientasTests
         Assert.Equal("changed", File.ReadAllText(envio & "/1/sub/b.txt"))
         Assert.Equal("one", File.ReadAllText(envio & "/1/a.txt"))
         Assert.Equal({RAIZ & "/1/a.txt", RAIZ & "/1/sub/b.txt"}, File.ReadAllLines(envio & "/1.txt"))
+        Assert.Equal({RAIZ & "/1/sub/b.txt"}, File.ReadAllLines(envio & "/sub.txt"))
+        Assert.Equal({"b.txt"}, Directory.GetFiles(envio & "/sub", "*", SearchOption.AllDirectories).Select(Function(f) Path.GetFileName(f)))
         m.Dispose()
     End Sub
 
@@ -152,7 +183,7 @@ Public Class HerramientasTests
     Public Sub ListarCarpeta_EscribeLaListaEnLists()
         Dim m As main = MainAnalizado()
         sistema.LASTDIR_OBTENER_ARCHIVOS = RAIZ & "/2"
-        Pasos(Dialogo())
+        Pasos(Dialogo(), Responder("OK"))
         m.mLISTARDIR.PerformClick()
         Dim lista As String = Directory.GetFiles(sistema.d_LISTS.Replace("\", "/"), "*.txt").Single()
         Assert.Equal({RAIZ & "/2/a.txt", RAIZ & "/2/sub/c.txt", RAIZ & "/2/sub/d.txt"}, File.ReadAllLines(lista).OrderBy(Function(l) l))
@@ -174,7 +205,7 @@ Public Class HerramientasTests
     ''' <summary>
     ''' Job 19: with auto check on (its default), a file changed in the source updates its row, and a
     ''' locked one unlocks with one click; once the source is another folder, only that folder is
-    ''' watched.
+    ''' watched, and a new file of 100 MB shows its whole size.
     ''' </summary>
     <Fact>
     Public Sub AutoCheck_ActualizaLaFilaCambiada()
@@ -193,11 +224,15 @@ Public Class HerramientasTests
         m.AnalizarAhora()
         File.WriteAllText(RAIZ & "/1/late.txt", "late")
         Threading.Thread.Sleep(500)
-        File.WriteAllText(RAIZ & "/3/f.txt", "f")
+        Using f As FileStream = File.Create(RAIZ & "/3/f.txt")
+            f.SetLength(104857600)
+        End Using
         Esperar(Function() Filas(m).Contains("f.txt=NUEVO"))
         m.OPC_AUTO_CHECK.Checked = False
         m.evalAutoCheck()
         Assert.Equal({"e.txt=NUEVO", "f.txt=NUEVO"}, Filas(m))
+        Dim tamano = m.LISTA_ORIGEN.Rows.Cast(Of DataGridViewRow)().Single(Function(f) CStr(f.Cells(m.cname.Index).Value) = "f.txt").Cells(m.csize.Index).Value
+        Assert.Equal("102400 KB", tamano)
         m.Dispose()
     End Sub
 

@@ -28,9 +28,16 @@ Public Class ProyectoTests
         Assert.True(sistema.cargarUltimoProyecto())
         Assert.Equal(sistema.d_PROJECTS & "MY_PROJ\", sistema.d_CURRENT_PROJECT)
 
+        Escribir(RAIZ & "/9/keep.txt", "keep")
+        Dim mensajes As New List(Of String)
         Dim p2 As New proyectos()
         Pasos(Function()
                   If Not p2.Visible Then Return False
+                  p2.disponibles.Text = String.Concat(Enumerable.Repeat("../", 30)) & RAIZ.Substring(1) & "/9"
+                  p2.BeginInvoke(New Action(Sub() Clic(p2.btnDelete)))
+                  Return True
+              End Function, Responder("OK", mensajes),
+              Function()
                   p2.disponibles.Text = "MY_PROJ"
                   p2.BeginInvoke(New Action(Sub() Clic(p2.btnDelete)))
                   Return True
@@ -40,13 +47,16 @@ Public Class ProyectoTests
                   Return True
               End Function)
         p2.ShowDialog()
+        Assert.Equal({idioma.getVALOR(248)}, mensajes)
+        Assert.True(File.Exists(RAIZ & "/9/keep.txt"))
         Assert.False(Directory.Exists(sistema.d_PROJECTS & "MY_PROJ"))
         m.Dispose()
     End Sub
 
     ''' <summary>
     ''' Job 3: Enter in the path boxes analyses, "+" keeps the path in pathslist1.ini, "-" removes it,
-    ''' and the destinations list sets a subfolder as destination.
+    ''' and the destinations list sets a subfolder as destination, but warns of the source folder; a
+    ''' sibling folder whose name starts with the source's is not inside it.
     ''' </summary>
     <Fact>
     Public Sub Rutas_EnterFavoritosYDestinos()
@@ -73,6 +83,22 @@ Public Class ProyectoTests
               End Function)
         Clic(m.btnServer)
         Assert.Equal(RAIZ & "/2/3", m.destino.Text)
+
+        Dim mensajes As New List(Of String)
+        m.destino.Text = RAIZ & "/1"
+        Pasos(Function()
+                  Dim d = Abierto(Of destinos)()
+                  If d Is Nothing OrElse d.lista.Items.Count < 3 Then Return False
+                  d.lista.SelectedItem = RAIZ & "/1"
+                  d.BeginInvoke(New Action(Sub() Clic(d.btnOK)))
+                  Return True
+              End Function, Responder("OK", mensajes))
+        Clic(m.btnServer)
+        Assert.Equal({idioma.getVALOR(220)}, mensajes)
+        m.destino.Text = RAIZ & "/12"
+        Assert.False(m.DestinoEnOrigen())
+        m.destino.Text = RAIZ & "/1/sub"
+        Assert.True(m.DestinoEnOrigen())
         m.Dispose()
     End Sub
 
@@ -172,7 +198,8 @@ Public Class ProyectoTests
     End Sub
 
     ''' <summary>
-    ''' Job 18: the excluded folders are kept as folders and *word* patterns, and filter the list.
+    ''' Job 18: the excluded folders are kept as folders and *word* patterns, and filter the list;
+    ''' answering No to closing keeps the edits.
     ''' </summary>
     <Fact>
     Public Sub DirectoriosExcluidos_CarpetasYPatrones()
@@ -181,7 +208,11 @@ Public Class ProyectoTests
                   Dim e = Abierto(Of excludedirs)()
                   If e Is Nothing OrElse Not e.Visible Then Return False
                   e.CFG_DIRS_OUT.Text = RAIZ & "/1/sub" & vbLf & "*bin*" & vbLf & "tmp*" & vbLf & "/no/existe"
-                  e.guardar()
+                  e.BeginInvoke(New Action(Sub() Clic(e.btnClose)))
+                  Return True
+              End Function, Responder("No"),
+              Function()
+                  Abierto(Of excludedirs)().guardar()
                   Return True
               End Function)
         m.mostrarPanelDirectoriosExcluidos()
@@ -201,6 +232,7 @@ Public Class ProyectoTests
         Dim m As main = AbrirMain()
         Pasos(Function()
                   If Not m.Visible Then Return False
+                  m.tautostart.Enabled = False
                   m.origen.Text = RAIZ & "/1" : m.destino.Text = RAIZ & "/2"
                   cfgParameters.USE_BACKUP = False
                   m.BeginInvoke(New Action(AddressOf m.salida))

@@ -165,6 +165,10 @@ Public Class ReglasTests
         Dim f As String = Path.GetTempFileName()
         File.WriteAllText(f, "abc")
         Assert.Equal("900150983CD24FB0D6963F7D28E17F72", CheckMD5.getMD5CODEfromFILE(f))
+        File.WriteAllText(f, "é")
+        Dim otro As String = CheckMD5.getMD5CODEfromFILE(f)
+        File.WriteAllText(f, "è")
+        Assert.NotEqual(otro, CheckMD5.getMD5CODEfromFILE(f))
         File.Delete(f)
         Assert.Equal("", CheckMD5.getMD5CODEfromFILE(f))
     End Sub

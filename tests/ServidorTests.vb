@@ -5,13 +5,18 @@ Public Class ServidorTests
 
     ''' <summary>
     ''' Job 21: a newer version is offered with an active link, and a check on the update thread
-    ''' changes the notice on main's thread; the same version is up to date.
+    ''' changes the notice on main's thread, also the one its constructor starts before main has a
+    ''' window; the same version is up to date.
     ''' </summary>
     <Fact>
     Public Sub Actualizar_AvisaDeVersionNuevaYDeVersionIgual()
         Limpiar()
         Using servidor As New ServidorVendor()
-            Dim m As main = NuevoMain()
+            Dim m As New main()
+            CType(GetType(main).GetField("thread_updater", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m), Threading.Thread).Join()
+            Assert.Equal("---", m.aviso_update.Text)
+            EsperarActualizacion(m)
+            Assert.Equal(idioma.getVALOR(59) & " (1.5) " & idioma.getVALOR(60), m.aviso_update.Text)
             Dim ventana As IntPtr = m.Handle
             Dim otroHilo As Boolean = False
             AddHandler m.aviso_update.TextChanged, Sub() otroHilo = otroHilo Or m.InvokeRequired
