@@ -6,7 +6,7 @@ Partial Public Class main
     Inherits Form
 
 
-#Region " Funciones Main - parte 2 de 3 "
+#Region " Funciones Main "
 
 
 #Region " MENU PRINCIPAL "

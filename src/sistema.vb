@@ -301,7 +301,6 @@ Public Class sistema
         Return False
     End Function
 
-    'PASO 1
     'elimina de un nombre de proyecto los caracteres ilegales
     Public Shared Sub adecuarNombreProyecto(ByRef n As String)
         ' Reserved device names are checked after trimming and before underscoring. Example: "  My
@@ -347,7 +346,6 @@ NEXT_PASO:
 
     End Sub
 
-    'PASO2
     'crear necesarias
     Public Shared Sub crearDirs()
 

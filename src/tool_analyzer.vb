@@ -301,7 +301,7 @@ Partial Public Class tool_analyzer
 
 
     ' ------------------------------
-    '     L I S T A S    2    ( ! ! ! ! )
+    '     L I S T A S
     Private kAutoStart As Integer = 0
     Private Sub lista1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lista1.MouseDoubleClick
         cargarEnlace(1)
@@ -351,7 +351,6 @@ Partial Public Class tool_analyzer
                         par = par.Replace(" :: ", "·")
                         Dim itm As String() = par.Split("·"c)
                         If (itm.Length = 2) Then
-                            ' - LO NUEVOOO !!
                             tw.WriteLine(itm(1))
                         End If
                     End If
