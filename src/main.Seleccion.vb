@@ -508,14 +508,14 @@ Partial Public Class main
         Dim ESTADO_2 As Boolean = sistema.existeRuta(destino.Text)
 
         Dim SELECTED As Integer = contarSeleccionados()
-        Dim FALLOS As Integer = 0
+        Dim COPIADOS As Integer = 0
         Dim LOCKED As Integer = 0
         ' The selected rows handled so far, shown against SELECTED.
         Dim PROCESADOS As Integer = 0
 
         If ESTADO_1 And ESTADO_2 Then
 
-            Dim fallosIDX As Integer = 0
+            Dim filaIDX As Integer = 0
             LOG_OPERACION_OK.Clear()
             LOG_OPERACION_ER.Clear()
 
@@ -532,10 +532,10 @@ Partial Public Class main
             ' reorders the visible list.
             LISTA_ORIGEN.Sort(cruta, ListSortDirection.Ascending)
 
-            Do While fallosIDX < LISTA_ORIGEN.RowCount
+            Do While filaIDX < LISTA_ORIGEN.RowCount
 
-                Dim seleccionado As Boolean = LISTA_ORIGEN(ccheck.Index, fallosIDX).Value
-                Dim rutaMain As String = LISTA_ORIGEN(cruta.Index, fallosIDX).Value
+                Dim seleccionado As Boolean = LISTA_ORIGEN(ccheck.Index, filaIDX).Value
+                Dim rutaMain As String = LISTA_ORIGEN(cruta.Index, filaIDX).Value
 
                 If seleccionado Then
 
@@ -557,16 +557,16 @@ Partial Public Class main
 
                         'COPIAMOS
                         If copiarArchivo(rutaMain, rutaBackUp, True) Then
-                            ' FALLOS counts the selected, unlocked rows for which copiarArchivo
-                            ' returned True. correctos and the choice of final message are all
+                            ' COPIADOS counts the selected, unlocked rows for which copiarArchivo
+                            ' returned True. NO_COPIADOS and the choice of final message are all
                             ' derived from it.
-                            FALLOS = FALLOS + 1
+                            COPIADOS = COPIADOS + 1
                         End If
 
                         ' DIVISOR must be nonzero, since Mod by zero throws DivideByZeroException.
                         ' Messages are pumped on every row whose index is not a multiple of
                         ' DIVISOR.
-                        If fallosIDX Mod DIVISOR <> 0 Then Application.DoEvents()
+                        If filaIDX Mod DIVISOR <> 0 Then Application.DoEvents()
 
                         PROCESADOS += 1
                         estado.Text = idioma.getVALOR(195) & " (" & PROCESADOS & "/" & SELECTED & ").."
@@ -574,12 +574,12 @@ Partial Public Class main
                         Progreso(PROCESADOS, SELECTED)
                     Else
                         ' Locked rows stay counted in SELECTED, so they are part of the SELECTED -
-                        ' FALLOS figure.
+                        ' COPIADOS figure.
                         LOCKED = LOCKED + 1
                     End If
                 End If
 
-                fallosIDX = fallosIDX + 1
+                filaIDX = filaIDX + 1
             Loop
 
             Application.DoEvents()
@@ -594,21 +594,21 @@ Partial Public Class main
 
             evalBackup(d_BACKUPS, d_BACKUPS_COPIA)
 
-            Dim correctos As Integer = SELECTED - FALLOS
+            Dim NO_COPIADOS As Integer = SELECTED - COPIADOS
 
             ' With nothing selected, LOCKED and SELECTED are both 0, so this branch is taken and
             ' no log is shown.
             If LOCKED = SELECTED Then
                 MsgBox(idioma.getVALOR(135) & vbCr & vbCr & idioma.getVALOR(136), MsgBoxStyle.Exclamation, idioma.getVALOR(105))
 
-            ElseIf FALLOS = SELECTED Then
+            ElseIf COPIADOS = SELECTED Then
                 PROCESO_ANALISIS_SOLICITADO = True
                 sistema.OCUPADO = False
                 analizarArchivos(False)
-            ElseIf FALLOS = 0 Then
+            ElseIf COPIADOS = 0 Then
                 MsgBox(idioma.getVALOR(137) & vbCr & vbCr & idioma.getVALOR(138), MsgBoxStyle.Critical, idioma.getVALOR(105))
             Else
-                MsgBox(idioma.getVALOR(139) & vbCr & vbCr & idioma.getVALOR(140) & " (" & correctos & ") " & idioma.getVALOR(141), MsgBoxStyle.Exclamation, idioma.getVALOR(105))
+                MsgBox(idioma.getVALOR(139) & vbCr & vbCr & idioma.getVALOR(140) & " (" & NO_COPIADOS & ") " & idioma.getVALOR(141), MsgBoxStyle.Exclamation, idioma.getVALOR(105))
             End If
 
         Else
