@@ -79,8 +79,8 @@ Public Class destinos
             If (lista.Text = DESTINO_RAIZ) Then
                 Try
                     ' Index 1 is the default folder, since "..." is always added first.
-                    Dim FirsItem = lista.Items(1)
-                    Dim ruta = FirsItem.ToString
+                    Dim ItemDefecto = lista.Items(1)
+                    Dim ruta = ItemDefecto.ToString
                     Dim subruta = Path.GetDirectoryName(ruta)
                     ' At a drive root there is no parent, so the default folder itself is kept.
                     If My.Computer.FileSystem.DirectoryExists(subruta) Then

@@ -56,12 +56,12 @@ Public Class excludedirs
                 '---------------------------------------------
                 Dim EXISTE_DIR As Boolean = My.Computer.FileSystem.DirectoryExists(directorio)
                 Dim COMODIN As Boolean = directorio.Contains("*")
-                Dim COMODIN_START As Boolean = directorio.Contains("\")
-                Dim COMODIN_END As Boolean = directorio.Contains("/")
+                Dim TIENE_BARRA_INVERTIDA As Boolean = directorio.Contains("\")
+                Dim TIENE_BARRA As Boolean = directorio.Contains("/")
                 ' A line counts as a wildcard only if it is not an existing folder, holds at least
                 ' one "*" and has no "\" or "/". So "*cache*" passes, but a missing path such as
                 ' "d:\old*" is dropped.
-                Dim EXISTE_DIRMOD As Boolean = (Not EXISTE_DIR) And COMODIN And (Not COMODIN_START) And (Not COMODIN_END)
+                Dim EXISTE_DIRMOD As Boolean = (Not EXISTE_DIR) And COMODIN And (Not TIENE_BARRA_INVERTIDA) And (Not TIENE_BARRA)
                 If EXISTE_DIRMOD Then
                     Dim SIN_COMODIN As String = directorio
                     SIN_COMODIN = SIN_COMODIN.Replace("*", "") ' VERSION SIN ASTERISCOS
@@ -112,9 +112,9 @@ Public Class excludedirs
                 '---------------------------------------------
                 Dim EXISTE_DIR As Boolean = My.Computer.FileSystem.DirectoryExists(directorio)
                 Dim COMODIN As Boolean = directorio.Contains("*")
-                Dim COMODIN_START As Boolean = directorio.Contains("\")
-                Dim COMODIN_END As Boolean = directorio.Contains("/")
-                Dim EXISTE_DIRMOD As Boolean = (Not EXISTE_DIR) And COMODIN And (Not COMODIN_START) And (Not COMODIN_END)
+                Dim TIENE_BARRA_INVERTIDA As Boolean = directorio.Contains("\")
+                Dim TIENE_BARRA As Boolean = directorio.Contains("/")
+                Dim EXISTE_DIRMOD As Boolean = (Not EXISTE_DIR) And COMODIN And (Not TIENE_BARRA_INVERTIDA) And (Not TIENE_BARRA)
                 '---------------------------------------------
                 If EXISTE_DIR = True Then
                     '■ Make sure that all dirs have an Ending slash !!

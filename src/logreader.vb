@@ -46,10 +46,10 @@ Public Class logreader
     End Sub
 
     Public Sub seleccionarIdioma()
-        Dim id As String = cfgParameters.IDIOMA_SELECTED
+        Dim idioma_seleccionado As String = cfgParameters.IDIOMA_SELECTED
         Try
-            If id = "" Then id = "Castellano"
-            idioma.I_ACTUAL = idioma.cargarIdiomaConcreto(id)
+            If idioma_seleccionado = "" Then idioma_seleccionado = "Castellano"
+            idioma.I_ACTUAL = idioma.cargarIdiomaConcreto(idioma_seleccionado)
             ' If the chosen language loads no entries, the built-in table is used instead.
             If idioma.I_ACTUAL.Count = 0 Then
                 If idioma.idioma_general = "ES" Then idioma.I_ACTUAL = idioma.I_DEFECTO_ES Else idioma.I_ACTUAL = idioma.I_DEFECTO_EN

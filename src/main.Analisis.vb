@@ -677,27 +677,27 @@ Partial Public Class main
                 ' Shift forces comparing even when USE_COMPARER is off, but both files must exist.
                 If (usarComp Or My.Computer.Keyboard.ShiftKeyDown) And existeOrig And existeDest Then
 
-                    Dim WINMERGE_PATH_X32 As String = sistema.d_PROGRAMA & "TOOLS\WINMERGE\winmerge.exe"
-                    Dim WINMERGE_PATH_X86 As String = sistema.d_PROGRAMA & "TOOLS\WINMERGE\WinMergeU.exe"
+                    Dim WINMERGE_PATH As String = sistema.d_PROGRAMA & "TOOLS\WINMERGE\winmerge.exe"
+                    Dim WINMERGEU_PATH As String = sistema.d_PROGRAMA & "TOOLS\WINMERGE\WinMergeU.exe"
 
-                    Dim winmerge_file As String = ""
+                    Dim winmerge_argumentos As String = ""
 
                     ' Both paths are quoted so paths with spaces reach the comparer as two
                     ' arguments.
-                    winmerge_file = """" & ARCH_ORIGEN_PATH & """ """ & ARCH_DESTINO_PATH & """"
+                    winmerge_argumentos = """" & ARCH_ORIGEN_PATH & """ """ & ARCH_DESTINO_PATH & """"
 
 
                     ' Shift also bypasses the external comparer under TOOLS\WINMERGE and goes
                     ' straight to tool_comparar.
-                    If Not My.Computer.Keyboard.ShiftKeyDown And (My.Computer.FileSystem.FileExists(WINMERGE_PATH_X32) Or My.Computer.FileSystem.FileExists(WINMERGE_PATH_X86)) Then
+                    If Not My.Computer.Keyboard.ShiftKeyDown And (My.Computer.FileSystem.FileExists(WINMERGE_PATH) Or My.Computer.FileSystem.FileExists(WINMERGEU_PATH)) Then
                         Try
                             ' The first executable is tried even if only the second exists. A
                             ' missing file makes Process.Start throw, and the second is tried.
-                            System.Diagnostics.Process.Start(WINMERGE_PATH_X32, winmerge_file)
+                            System.Diagnostics.Process.Start(WINMERGE_PATH, winmerge_argumentos)
                             Exit Sub
                         Catch ex As Exception
                             Try
-                                System.Diagnostics.Process.Start(WINMERGE_PATH_X86, winmerge_file)
+                                System.Diagnostics.Process.Start(WINMERGEU_PATH, winmerge_argumentos)
                                 Exit Sub
                             Catch ex2 As Exception
 

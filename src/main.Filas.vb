@@ -293,7 +293,7 @@ Partial Public Class main
         p_old.Image = imagenes.Images.Item(3)
         p_null.Image = imagenes.Images.Item(4)
 
-        'determino veces el color que debo usar (de la columna ESTADO) para aplicarlo a la columna DIFERENCIAS
+        'determino veces el color que debo usar (de la columna NOMBRE) para aplicarlo a la columna DIFERENCIAS
 
         Dim listaAUX As DataGridView = New DataGridView
         If idLista = 1 Then
@@ -302,14 +302,14 @@ Partial Public Class main
             listaAUX = LISTA_DESTINO
         End If
 
-        Dim indiceColumnaESTADO As Integer = -1
+        Dim indiceColumnaNOMBRE As Integer = -1
         Dim indiceColumnaDIFERENCIAS As Integer = -1
 
         If idLista = 1 Then
-            indiceColumnaESTADO = cname.Index
+            indiceColumnaNOMBRE = cname.Index
             indiceColumnaDIFERENCIAS = cdiferencias.Index
         Else
-            indiceColumnaESTADO = cname2.Index
+            indiceColumnaNOMBRE = cname2.Index
             indiceColumnaDIFERENCIAS = cdiferencias2.Index
 
         End If
@@ -328,8 +328,8 @@ Partial Public Class main
 
             ' The colours come from the cname cell's own style, not the row's DefaultCellStyle, so
             ' whatever was set on that cell is what the differences column shows.
-            aColor = listaAUX(indiceColumnaESTADO, r).Style.BackColor
-            sColor = listaAUX(indiceColumnaESTADO, r).Style.ForeColor
+            aColor = listaAUX(indiceColumnaNOMBRE, r).Style.BackColor
+            sColor = listaAUX(indiceColumnaNOMBRE, r).Style.ForeColor
 
             listaAUX(indiceColumnaDIFERENCIAS, r).Style.BackColor = aColor
             listaAUX(indiceColumnaDIFERENCIAS, r).Style.SelectionBackColor = aColor

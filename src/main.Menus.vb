@@ -644,8 +644,8 @@ Partial Public Class main
 
     Public Function DirectorioPermitido(ByVal directorio As String) As Boolean
 
-        Dim array1 As New ArrayList
-        Dim array2 As New ArrayList
+        Dim carpetas_excluidas As New ArrayList
+        Dim comodines As New ArrayList
 
         ' An empty exclusion string allows every folder without reading the list.
         If DIRECTORIOS_NO = "" Then
@@ -680,12 +680,12 @@ Partial Public Class main
                 ' Entries that are neither an existing folder nor a valid pattern are ignored, so
                 ' a deleted excluded folder stops filtering anything.
                 If es_dir = True Then
-                    If array1.Contains(dir) = False Then
-                        array1.Add(dir)
+                    If carpetas_excluidas.Contains(dir) = False Then
+                        carpetas_excluidas.Add(dir)
                     End If
                 ElseIf es_catch_dir = True Then
-                    If array2.Contains(dir) = False Then
-                        array2.Add(dir)
+                    If comodines.Contains(dir) = False Then
+                        comodines.Add(dir)
                     End If
                 End If
 
@@ -695,17 +695,17 @@ Partial Public Class main
 
             ' Existing folders are matched exactly, so an excluded folder does not exclude its
             ' subfolders through this list.
-            If array1.Contains(directorio) = True Then
+            If carpetas_excluidas.Contains(directorio) = True Then
                 Return False
             End If
 
             Dim exit_directorio As Boolean = False
             Dim i As Integer = 0
-            While i < array2.Count
+            While i < comodines.Count
 
-                Dim dd1 As String = array2.Item(i).ToString.Replace("*", "")
-                Dim dd2 As String = array2.Item(i).ToString.Replace("*", "")
-                Dim dd3 As String = array2.Item(i).ToString.Replace("*", "")
+                Dim dd1 As String = comodines.Item(i).ToString.Replace("*", "")
+                Dim dd2 As String = comodines.Item(i).ToString.Replace("*", "")
+                Dim dd3 As String = comodines.Item(i).ToString.Replace("*", "")
 
                 ' "*bin*" gives "\bin\", "\bin" and "bin\" with the platform's separator, as in
                 ' the listed folders. Matching is by substring, so "c:\proj\bin\debug",
@@ -735,7 +735,7 @@ Partial Public Class main
 
     Public Function ExtensionPermitida(ByVal extension As String) As Boolean
 
-        Dim array1 As New ArrayList
+        Dim extensiones As New ArrayList
         If EXTENSIONES_NO <> "" Then
 
             Dim extensionesNo As String = cfgParameters.EXTENSIONES_NO
@@ -744,12 +744,12 @@ Partial Public Class main
             Dim ext As String
 
             For Each ext In exte
-                array1.Add(ext)
+                extensiones.Add(ext)
             Next
 
             ' Matching is exact and case-sensitive against the space-separated list. Callers pass
             ' the extension lower-cased and without its dot, for example "txt".
-            If array1.Contains(extension) Then
+            If extensiones.Contains(extension) Then
                 Return False
             End If
 
@@ -873,19 +873,19 @@ Partial Public Class main
     Public Sub cargarTituloVentana()
 
         ' The project folder name is added to the title only when that folder exists on disk.
-        Dim NOMBRE_JUEGO As String = "" : Dim d_actual As String = sistema.d_CURRENT_PROJECT
+        Dim TITULO_PROYECTO As String = "" : Dim d_actual As String = sistema.d_CURRENT_PROJECT
         If My.Computer.FileSystem.DirectoryExists(d_actual) = True Then
             quitarBarraFinal(d_actual)
             Dim NOMBRE_D_CURRENT_PROJECT As String = Path.GetFileName(d_actual)
-            NOMBRE_JUEGO = " - [" & idioma.getVALOR(244) & " " & NOMBRE_D_CURRENT_PROJECT & "]"
+            TITULO_PROYECTO = " - [" & idioma.getVALOR(244) & " " & NOMBRE_D_CURRENT_PROJECT & "]"
         Else
-            NOMBRE_JUEGO = ""
+            TITULO_PROYECTO = ""
         End If
 
         If (MODO_DEMO()) Then
-            Me.Text = titulo_ventana & " v." & version_actual_s & NOMBRE_JUEGO & " - (DEMO VERSION)"
+            Me.Text = titulo_ventana & " v." & version_actual_s & TITULO_PROYECTO & " - (DEMO VERSION)"
         Else
-            Me.Text = titulo_ventana & " v." & version_actual_s & NOMBRE_JUEGO
+            Me.Text = titulo_ventana & " v." & version_actual_s & TITULO_PROYECTO
         End If
 
 

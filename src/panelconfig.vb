@@ -1,5 +1,5 @@
 Public Class panelconfig
-    Private Sub destinos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub panelconfig_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         CFG_IDIOMAS.Items.Clear()
         CFG_IDIOMAS.Items.Add("Castellano")
@@ -126,7 +126,7 @@ Public Class panelconfig
     ''' </summary>
     Private ReadOnly IDSEP As String = "="
     Sub cargarEXTENSIONESPredefinidas()
-        Dim DATAMAX As New ArrayList
+        Dim PREDEFINIDAS As New ArrayList
 
         CFG_EXTENSIONES_PREDEFINIDAS_IN.Sorted = False
         CFG_EXTENSIONES_PREDEFINIDAS_OUT.Sorted = False
@@ -135,39 +135,39 @@ Public Class panelconfig
         CFG_EXTENSIONES_PREDEFINIDAS_IN.Items.Clear()
         CFG_EXTENSIONES_PREDEFINIDAS_OUT.Items.Clear()
 
-        DATAMAX.Add("vb vbs cs resx")
-        DATAMAX.Add("java jsl")
-        DATAMAX.Add("wsf")
-        DATAMAX.Add("txt ini cfg")
-        DATAMAX.Add("mdf mdb")
-        DATAMAX.Add("htm html hta")
-        DATAMAX.Add("cd rpt")
-        DATAMAX.Add("ascx asmx")
-        DATAMAX.Add("asp aspx")
-        DATAMAX.Add("exe bat com ")
-        DATAMAX.Add("ico cur")
+        PREDEFINIDAS.Add("vb vbs cs resx")
+        PREDEFINIDAS.Add("java jsl")
+        PREDEFINIDAS.Add("wsf")
+        PREDEFINIDAS.Add("txt ini cfg")
+        PREDEFINIDAS.Add("mdf mdb")
+        PREDEFINIDAS.Add("htm html hta")
+        PREDEFINIDAS.Add("cd rpt")
+        PREDEFINIDAS.Add("ascx asmx")
+        PREDEFINIDAS.Add("asp aspx")
+        PREDEFINIDAS.Add("exe bat com ")
+        PREDEFINIDAS.Add("ico cur")
 
-        DATAMAX.Add("jpg png bmp gif tiff")
+        PREDEFINIDAS.Add("jpg png bmp gif tiff")
 
-        DATAMAX.Add("disco browser sitemap master")
-        DATAMAX.Add("settings config")
-        DATAMAX.Add("manifest cache myapp resources")
-        DATAMAX.Add("asa asax ashx")
-        DATAMAX.Add("js css json xml xsd xslt")
-        DATAMAX.Add("skin wsf rdlc nupkg")
+        PREDEFINIDAS.Add("disco browser sitemap master")
+        PREDEFINIDAS.Add("settings config")
+        PREDEFINIDAS.Add("manifest cache myapp resources")
+        PREDEFINIDAS.Add("asa asax ashx")
+        PREDEFINIDAS.Add("js css json xml xsd xslt")
+        PREDEFINIDAS.Add("skin wsf rdlc nupkg")
 
-        DATAMAX.Add("dll")
+        PREDEFINIDAS.Add("dll")
 
-        DATAMAX.Add("sln suo")
-        DATAMAX.Add("ps1 psd1")
-        DATAMAX.Add("targets transform")
+        PREDEFINIDAS.Add("sln suo")
+        PREDEFINIDAS.Add("ps1 psd1")
+        PREDEFINIDAS.Add("targets transform")
 
-        DATAMAX.Add("iso zip rar 7z ace")
-        DATAMAX.Add("arj bz2 gzip cab jar")
-        DATAMAX.Add("lzh tar uharc uue xz z")
+        PREDEFINIDAS.Add("iso zip rar 7z ace")
+        PREDEFINIDAS.Add("arj bz2 gzip cab jar")
+        PREDEFINIDAS.Add("lzh tar uharc uue xz z")
 
         Dim token As String
-        For Each token In DATAMAX
+        For Each token In PREDEFINIDAS
             ' Trim drops the trailing space in entries such as "exe bat com ".
             token = Trim(token.ToLower)
 
@@ -424,7 +424,7 @@ Public Class panelconfig
         ' Any exception leaves the remaining captions unchanged and is not reported.
         Try
 
-            ' Index 0 is "Castellano" because of the Add order in destinos_Load.
+            ' Index 0 is "Castellano" because of the Add order in panelconfig_Load.
             If l = "" Or l = "Castellano" Then
                 CFG_IDIOMAS.SelectedIndex = 0
             End If

@@ -4,7 +4,7 @@ Public Class proyectos
     ''' evalTipos must run after evalDemo has filled disponibles, because ExisteProyectoActual
     ''' checks its items.
     ''' </summary>
-    Private Sub newinputbox_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub proyectos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         evalDemo()
         cargarTipos()
         seleccionarIdioma()
@@ -121,9 +121,9 @@ Public Class proyectos
         disponibles.Items.Clear()
         Try
 
-            Dim PROYECTS As New IO.DirectoryInfo(d_PROJECTS)
+            Dim PROYECTOS As New IO.DirectoryInfo(d_PROJECTS)
             Dim di As IO.DirectoryInfo
-            Dim subDirs() As System.IO.DirectoryInfo = PROYECTS.GetDirectories("*.*", IO.SearchOption.TopDirectoryOnly)
+            Dim subDirs() As System.IO.DirectoryInfo = PROYECTOS.GetDirectories("*.*", IO.SearchOption.TopDirectoryOnly)
             Dim nombre As String
             For Each di In subDirs
                 nombre = System.IO.Path.GetFileName(di.FullName).ToString.ToUpper

@@ -1,7 +1,7 @@
 Public Class selector
 
 
-    Private Sub destinos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub selector_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         seleccionarIdioma()
         Me.Text = sistema.titulo_ventana
 
@@ -74,13 +74,13 @@ Public Class selector
     End Sub
 
     Sub seleccionarIdioma()
-        Dim X As String = cfgParameters.IDIOMA_SELECTED
+        Dim idioma_seleccionado As String = cfgParameters.IDIOMA_SELECTED
         ' Any failure here leaves the designer texts in place.
         Try
             ' An empty setting falls back to Castellano. An empty loaded set falls back to the
             ' built-in Spanish or English texts, chosen by idioma_general.
-            If X = "" Then X = "Castellano"
-            idioma.I_ACTUAL = idioma.cargarIdiomaConcreto(X)
+            If idioma_seleccionado = "" Then idioma_seleccionado = "Castellano"
+            idioma.I_ACTUAL = idioma.cargarIdiomaConcreto(idioma_seleccionado)
             If idioma.I_ACTUAL.Count = 0 Then
                 If idioma.idioma_general = "ES" Then
                     idioma.I_ACTUAL = idioma.I_DEFECTO_ES

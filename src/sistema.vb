@@ -247,7 +247,7 @@ Public Class sistema
 
             Dim sreader As New StreamReader(f_last_project, System.Text.Encoding.Default, True)
             Dim path As String = sreader.ReadLine
-            Dim ext_preconfiguranadas As String = sreader.ReadLine
+            Dim ext_preconfiguradas As String = sreader.ReadLine
             sreader.Close()
 
             ' A missing first line or a folder that no longer exists returns False with no project
@@ -260,8 +260,8 @@ Public Class sistema
                 ' An empty or missing second line leaves the INCLUDE value from the project
                 ' config. A non-empty one overrides it, and guardarCFG then writes it into
                 ' configuration.ini.
-                If ext_preconfiguranadas <> "" Then
-                    cfgParameters.EXTENSIONES_SI = ext_preconfiguranadas
+                If ext_preconfiguradas <> "" Then
+                    cfgParameters.EXTENSIONES_SI = ext_preconfiguradas
                 End If
                 sistema.guardarCFG()
                 Return True
@@ -332,11 +332,11 @@ Public Class sistema
         ' to one.
         GoTo NEXT_PASO
 
-Redimensionar_foto:
+QUITAR_ESPACIO_DOBLE:
         n = n.Replace("  ", " ")
 NEXT_PASO:
         If n.Contains("  ") Then
-            GoTo Redimensionar_foto
+            GoTo QUITAR_ESPACIO_DOBLE
         End If
 
 
@@ -922,10 +922,10 @@ Load_IDIOMA:
 
     'muestra el panel de configuraciones
     Public Shared Sub verConfig()
-        Dim fff As New panelconfig
+        Dim p_config As New panelconfig
 
         ' Settings are saved only when the panel closes with OK.
-        If fff.ShowDialog = DialogResult.OK Then
+        If p_config.ShowDialog = DialogResult.OK Then
             'nuevas configuraciones guardadas
             sistema.guardarCFG()
         End If
@@ -935,8 +935,8 @@ Load_IDIOMA:
 
     'muestra el panel de la licencia
     Public Shared Sub panelLicencia()
-        Dim thiss As New GalnoTec.license(True)
-        thiss.ShowDialog()
+        Dim p_licencia As New GalnoTec.license(True)
+        p_licencia.ShowDialog()
 
 
     End Sub
@@ -1055,23 +1055,23 @@ Load_IDIOMA:
     'coge los archivos de un directorio (busquedas recursivas) y guarda su lista en un archivo de texto
     Public Shared Sub obtenerArchivosDesdeDirectorio()
 
-        Dim seleccior As New FolderBrowserDialog
-        seleccior.Description = idioma.getVALOR(66)
-        seleccior.RootFolder = Environment.SpecialFolder.Desktop
+        Dim dialogo As New FolderBrowserDialog
+        dialogo.Description = idioma.getVALOR(66)
+        dialogo.RootFolder = Environment.SpecialFolder.Desktop
         ' Reuses the last chosen folder only if it still exists.
         If My.Computer.FileSystem.DirectoryExists(LASTDIR_OBTENER_ARCHIVOS) Then
-            seleccior.SelectedPath = LASTDIR_OBTENER_ARCHIVOS
+            dialogo.SelectedPath = LASTDIR_OBTENER_ARCHIVOS
         Else
-            seleccior.SelectedPath = ""
+            dialogo.SelectedPath = ""
 
         End If
 
-        seleccior.ShowNewFolderButton = False
+        dialogo.ShowNewFolderButton = False
 
-        If seleccior.ShowDialog = DialogResult.OK Then
-            LASTDIR_OBTENER_ARCHIVOS = seleccior.SelectedPath
+        If dialogo.ShowDialog = DialogResult.OK Then
+            LASTDIR_OBTENER_ARCHIVOS = dialogo.SelectedPath
             Try
-                Dim dd As New DirectoryInfo(seleccior.SelectedPath)
+                Dim dd As New DirectoryInfo(dialogo.SelectedPath)
                 ' Recursive over all subfolders. The list file is named by getDateFull, so two
                 ' runs in the same second write to the same file.
                 Dim fileDs As FileInfo() = dd.GetFiles("*.*", SearchOption.AllDirectories)

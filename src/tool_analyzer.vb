@@ -47,16 +47,16 @@ Partial Public Class tool_analyzer
         seleccionarIdioma()
     End Sub
     Public Sub seleccionarIdioma()
-        Dim Name As String = cfgParameters.IDIOMA_SELECTED
+        Dim idioma_seleccionado As String = cfgParameters.IDIOMA_SELECTED
         Try
 
             ' An empty language setting falls back to "Castellano", and an empty dictionary falls
             ' back to the ES or EN defaults.
-            If (Name = "") Then
-                Name = "Castellano"
+            If (idioma_seleccionado = "") Then
+                idioma_seleccionado = "Castellano"
             End If
 
-            I_ACTUAL = cargarIdiomaConcreto(Name)
+            I_ACTUAL = cargarIdiomaConcreto(idioma_seleccionado)
 
             If (I_ACTUAL.Count = 0) Then
                 If (idioma_general = "ES") Then

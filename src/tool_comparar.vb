@@ -102,13 +102,13 @@ Public Class tool_comparar
 
     Public Sub seleccionarIdioma()
 
-        Dim val As String = cfgParameters.IDIOMA_SELECTED
+        Dim idioma_seleccionado As String = cfgParameters.IDIOMA_SELECTED
         Try
             ' An empty setting falls back to "Castellano".
-            If val = "" Then
-                val = "Castellano"
+            If idioma_seleccionado = "" Then
+                idioma_seleccionado = "Castellano"
             End If
-            idioma.I_ACTUAL = idioma.cargarIdiomaConcreto(val)
+            idioma.I_ACTUAL = idioma.cargarIdiomaConcreto(idioma_seleccionado)
 
             ' If the chosen language loads no entries, the built-in default set is used instead.
             If idioma.I_ACTUAL.Count = 0 Then

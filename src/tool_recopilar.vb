@@ -21,16 +21,16 @@ Public Class tool_recopilar
 
     Sub seleccionarIdioma()
 
-        Dim IDIOMA_SELECTED As String = GalnoTec.cfgParameters.IDIOMA_SELECTED
+        Dim idioma_seleccionado As String = GalnoTec.cfgParameters.IDIOMA_SELECTED
 
         Try
 
             ' An empty setting defaults to "Castellano".
-            If IDIOMA_SELECTED = "" Then
-                IDIOMA_SELECTED = "Castellano"
+            If idioma_seleccionado = "" Then
+                idioma_seleccionado = "Castellano"
             End If
 
-            idioma.I_ACTUAL = GalnoTec.idioma.cargarIdiomaConcreto(IDIOMA_SELECTED)
+            idioma.I_ACTUAL = GalnoTec.idioma.cargarIdiomaConcreto(idioma_seleccionado)
             ' A language that loads no entries falls back to the built-in Spanish or English
             ' table, chosen by idioma_general.
             If idioma.I_ACTUAL.Count = 0 Then
