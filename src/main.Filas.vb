@@ -15,9 +15,9 @@ Partial Public Class main
             Dim F2 As String = ""
 
             If idLista = 1 Then
-                F1 = LISTAAUX(cRUTA.Index, k).Value 'con la columna oculta con ruta del origen
+                F1 = LISTAAUX(cruta.Index, k).Value 'con la columna oculta con ruta del origen
             Else
-                F1 = LISTAAUX(cRUTA2.Index, k).Value 'con la columna oculta con ruta del origen
+                F1 = LISTAAUX(cruta2.Index, k).Value 'con la columna oculta con ruta del origen
             End If
 
             F2 = getDestinationFileName(F1, idLista)
@@ -39,9 +39,9 @@ Partial Public Class main
 
             'muestro la fecha de modificacion del ARCHIVO DESTINO
             If idLista = 1 Then
-                LISTAAUX(cDATEmodDESTINO.Index, k).Value = DATE_FECHA
+                LISTAAUX(cdatemoddestino.Index, k).Value = DATE_FECHA
             Else
-                LISTAAUX(cDATEmodDESTINO2.Index, k).Value = DATE_FECHA
+                LISTAAUX(cdatemoddestino2.Index, k).Value = DATE_FECHA
             End If
 
             ' With content comparison on, MD5 decides equal versus modified, and that needs the
@@ -60,11 +60,11 @@ Partial Public Class main
                         '=== DETERMINADO QUE SON IGUALES
 
                         If idLista = 1 Then
-                            LISTAAUX(cESTADO_imagen.Index, k).Value = auxStatusIgual.Image
-                            LISTAAUX(cESTADO.Index, k).Value = STATUS_IGUAL
+                            LISTAAUX(cestado_imagen.Index, k).Value = auxStatusIgual.Image
+                            LISTAAUX(cestado.Index, k).Value = STATUS_IGUAL
                         Else
-                            LISTAAUX(cESTADO_imagen2.Index, k).Value = auxStatusIgual.Image
-                            LISTAAUX(cESTADO2.Index, k).Value = STATUS_IGUAL
+                            LISTAAUX(cestado_imagen2.Index, k).Value = auxStatusIgual.Image
+                            LISTAAUX(cestado2.Index, k).Value = STATUS_IGUAL
                         End If
 
 
@@ -86,11 +86,11 @@ Partial Public Class main
                         '=== DETERMINADO QUE SON DIFERENTES
 
                         If idLista = 1 Then
-                            LISTAAUX(cESTADO_imagen.Index, k).Value = auxStatusModificado.Image
-                            LISTAAUX(cESTADO.Index, k).Value = STATUS_MODIFICADO
+                            LISTAAUX(cestado_imagen.Index, k).Value = auxStatusModificado.Image
+                            LISTAAUX(cestado.Index, k).Value = STATUS_MODIFICADO
                         Else
-                            LISTAAUX(cESTADO_imagen2.Index, k).Value = auxStatusModificado.Image
-                            LISTAAUX(cESTADO2.Index, k).Value = STATUS_MODIFICADO
+                            LISTAAUX(cestado_imagen2.Index, k).Value = auxStatusModificado.Image
+                            LISTAAUX(cestado2.Index, k).Value = STATUS_MODIFICADO
                         End If
 
                         LISTAAUX.Rows.Item(k).DefaultCellStyle.BackColor = COLOR_BG_MODIFICADO
@@ -109,11 +109,11 @@ Partial Public Class main
                 Else
 
                     If idLista = 1 Then
-                        LISTAAUX(cESTADO_imagen.Index, k).Value = auxStatusNuevo.Image
-                        LISTAAUX(cESTADO.Index, k).Value = STATUS_NUEVO
+                        LISTAAUX(cestado_imagen.Index, k).Value = auxStatusNuevo.Image
+                        LISTAAUX(cestado.Index, k).Value = STATUS_NUEVO
                     Else
-                        LISTAAUX(cESTADO_imagen2.Index, k).Value = auxStatusNuevo.Image
-                        LISTAAUX(cESTADO2.Index, k).Value = STATUS_NUEVO
+                        LISTAAUX(cestado_imagen2.Index, k).Value = auxStatusNuevo.Image
+                        LISTAAUX(cestado2.Index, k).Value = STATUS_NUEVO
                     End If
 
                     'no existe el archivo que se comparar
@@ -158,11 +158,11 @@ Partial Public Class main
                     LISTAAUX.Rows.Item(k).DefaultCellStyle.SelectionForeColor = COLOR_FC_SELECCION
 
                     If idLista = 1 Then
-                        LISTAAUX(cESTADO_imagen.Index, k).Value = auxStatusNuevo.Image
-                        LISTAAUX(cESTADO.Index, k).Value = STATUS_NUEVO
+                        LISTAAUX(cestado_imagen.Index, k).Value = auxStatusNuevo.Image
+                        LISTAAUX(cestado.Index, k).Value = STATUS_NUEVO
                     Else
-                        LISTAAUX(cESTADO_imagen2.Index, k).Value = auxStatusNuevo.Image
-                        LISTAAUX(cESTADO2.Index, k).Value = STATUS_NUEVO
+                        LISTAAUX(cestado_imagen2.Index, k).Value = auxStatusNuevo.Image
+                        LISTAAUX(cestado2.Index, k).Value = STATUS_NUEVO
                     End If
 
                     marcarDiferencias(F1, F2, k, idLista) 'colorea las dos columas
@@ -182,11 +182,11 @@ Partial Public Class main
                     LISTAAUX.Rows.Item(k).DefaultCellStyle.SelectionForeColor = COLOR_FC_SELECCION
 
                     If idLista = 1 Then
-                        LISTAAUX(cESTADO_imagen.Index, k).Value = auxStatusModificado.Image
-                        LISTAAUX(cESTADO.Index, k).Value = STATUS_MODIFICADO
+                        LISTAAUX(cestado_imagen.Index, k).Value = auxStatusModificado.Image
+                        LISTAAUX(cestado.Index, k).Value = STATUS_MODIFICADO
                     Else
-                        LISTAAUX(cESTADO_imagen2.Index, k).Value = auxStatusModificado.Image
-                        LISTAAUX(cESTADO2.Index, k).Value = STATUS_MODIFICADO
+                        LISTAAUX(cestado_imagen2.Index, k).Value = auxStatusModificado.Image
+                        LISTAAUX(cestado2.Index, k).Value = STATUS_MODIFICADO
                     End If
 
 
@@ -207,11 +207,11 @@ Partial Public Class main
                     LISTAAUX.Rows.Item(k).DefaultCellStyle.SelectionForeColor = COLOR_FC_SELECCION
 
                     If idLista = 1 Then
-                        LISTAAUX(cESTADO_imagen.Index, k).Value = auxStatusIgual.Image
-                        LISTAAUX(cESTADO.Index, k).Value = STATUS_IGUAL
+                        LISTAAUX(cestado_imagen.Index, k).Value = auxStatusIgual.Image
+                        LISTAAUX(cestado.Index, k).Value = STATUS_IGUAL
                     Else
-                        LISTAAUX(cESTADO_imagen2.Index, k).Value = auxStatusIgual.Image
-                        LISTAAUX(cESTADO2.Index, k).Value = STATUS_IGUAL
+                        LISTAAUX(cestado_imagen2.Index, k).Value = auxStatusIgual.Image
+                        LISTAAUX(cestado2.Index, k).Value = STATUS_IGUAL
                     End If
 
                     marcarDiferencias(F1, F2, k, idLista) 'colorea las dos columas
@@ -233,11 +233,11 @@ Partial Public Class main
                     marcarDiferencias(F1, F2, k, idLista) 'colorea las dos columas
 
                     If idLista = 1 Then
-                        LISTAAUX(cESTADO_imagen.Index, k).Value = iNULL.Image
-                        LISTAAUX(cESTADO.Index, k).Value = ""
+                        LISTAAUX(cestado_imagen.Index, k).Value = iNULL.Image
+                        LISTAAUX(cestado.Index, k).Value = ""
                     Else
-                        LISTAAUX(cESTADO_imagen2.Index, k).Value = iNULL.Image
-                        LISTAAUX(cESTADO2.Index, k).Value = ""
+                        LISTAAUX(cestado_imagen2.Index, k).Value = iNULL.Image
+                        LISTAAUX(cestado2.Index, k).Value = ""
                     End If
 
                 End If
@@ -246,11 +246,11 @@ Partial Public Class main
             End If
 
             'limpio colores
-            LISTAAUX(cESTADO_imagen.Index, k).Style.BackColor = Color.White
-            LISTAAUX(cESTADO_imagen.Index, k).Style.ForeColor = Color.Black
+            LISTAAUX(cestado_imagen.Index, k).Style.BackColor = Color.White
+            LISTAAUX(cestado_imagen.Index, k).Style.ForeColor = Color.Black
 
-            LISTAAUX(cESTADO_imagen.Index, k).Style.SelectionBackColor = Color.White
-            LISTAAUX(cESTADO_imagen.Index, k).Style.SelectionForeColor = Color.Black
+            LISTAAUX(cestado_imagen.Index, k).Style.SelectionBackColor = Color.White
+            LISTAAUX(cestado_imagen.Index, k).Style.SelectionForeColor = Color.Black
 
             ' The lock state is looked up by source path, so it survives reloading the list.
             If sistema.estaBloqueado(F1) Then

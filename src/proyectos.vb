@@ -121,9 +121,9 @@ Public Class proyectos
         disponibles.Items.Clear()
         Try
 
-            Dim PROYECTOS As New IO.DirectoryInfo(d_PROJECTS)
+            Dim DIR_PROYECTOS As New IO.DirectoryInfo(d_PROJECTS)
             Dim di As IO.DirectoryInfo
-            Dim subDirs() As System.IO.DirectoryInfo = PROYECTOS.GetDirectories("*.*", IO.SearchOption.TopDirectoryOnly)
+            Dim subDirs() As System.IO.DirectoryInfo = DIR_PROYECTOS.GetDirectories("*.*", IO.SearchOption.TopDirectoryOnly)
             Dim nombre As String
             For Each di In subDirs
                 nombre = System.IO.Path.GetFileName(di.FullName).ToString.ToUpper
