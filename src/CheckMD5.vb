@@ -5,12 +5,9 @@ Imports System.Text
 Public Class CheckMD5
 
     Public Shared Function getMD5CODEfromFILE(f As String) As String
-        Dim md5str As String
-
         Try
             ' Hashes the raw bytes, so files that differ in any byte get different hashes.
-            md5str = BitConverter.ToString(System.Security.Cryptography.MD5.Create().ComputeHash(System.IO.File.ReadAllBytes(f))).Replace("-", "")
-            Return md5str
+            Return BitConverter.ToString(System.Security.Cryptography.MD5.Create().ComputeHash(System.IO.File.ReadAllBytes(f))).Replace("-", "")
 
         Catch e As Exception
         End Try
@@ -23,15 +20,15 @@ Public Class CheckMD5
 
         Try
             Dim hash As Byte()
-            Dim StringBuilder As New System.Text.StringBuilder()
+            Dim resultado As New StringBuilder()
             Dim md5calc As System.Security.Cryptography.MD5 = System.Security.Cryptography.MD5.Create()
             ' UTF-8 keeps every character apart; ASCII text hashes as its own bytes.
             hash = md5calc.ComputeHash(Encoding.UTF8.GetBytes(str))
             For i As Integer = 0 To hash.Length - 1
                 ' Two uppercase hex digits per byte, so 16 bytes give 32 characters.
-                StringBuilder.Append(hash(i).ToString("X2"))
+                resultado.Append(hash(i).ToString("X2"))
             Next
-            Return StringBuilder.ToString()
+            Return resultado.ToString()
         Catch e As Exception
         End Try
         Return ""

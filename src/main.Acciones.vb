@@ -144,7 +144,7 @@ RETORNO:
         Dim diff As String = LISTA_ORIGEN.Item(cdiferencias.Index, ROWSELECTED1).Tag
         ' A Tag of Nothing converts to Nothing, which VB compares as equal to "". That row
         ' therefore opens the file instead of showing a message.
-        If diff <> "" AndAlso diff.ToString.Length > 0 Then
+        If diff <> "" AndAlso diff.Length > 0 Then
             MsgBox(diff, MsgBoxStyle.Exclamation, idioma.getVALOR(105))
         Else
             cargarArchivoSeleccionado(False)
@@ -419,12 +419,7 @@ RETORNO:
         ' "c:\data" and destination "c:\data\out" give True, but "c:\data2" gives False. Equal
         ' paths and empty boxes always give False, so callers test equality and emptiness
         ' separately.
-        Dim result As Boolean = DIR_ORIGEN <> DIR_DESTINO And DIR_ORIGEN <> "" And DIR_DESTINO <> "" And DIR_DESTINO.Replace("/", "\").StartsWith(DIR_ORIGEN.Replace("/", "\").TrimEnd("\"c) & "\")
-
-        If result = True Then
-            Return True
-        End If
-        Return False
+        Return DIR_ORIGEN <> DIR_DESTINO And DIR_ORIGEN <> "" And DIR_DESTINO <> "" And DIR_DESTINO.Replace("/", "\").StartsWith(DIR_ORIGEN.Replace("/", "\").TrimEnd("\"c) & "\")
     End Function
     Public Sub seleccionarDestino()
         If sistema.OCUPADO = True Then Exit Sub

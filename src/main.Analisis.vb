@@ -309,7 +309,7 @@ Partial Public Class main
                                         ' "C:\Src" gives "\web\a.asp". Only files that passed
                                         ' every filter are recorded, so the target pass treats any
                                         ' other target file as missing from the source.
-                                        Dim REF As String = arch_nombre_origen.ToString.ToLower.Replace(origen.Text.ToLower, "")
+                                        Dim REF As String = arch_nombre_origen.ToLower.Replace(origen.Text.ToLower, "")
                                         NOMBRES_ORIGEN.Add(REF)
 
                                     End If

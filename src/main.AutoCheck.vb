@@ -128,8 +128,7 @@ Partial Public Class main
 
                 i = 0
                 Do While i < ARCHIVOS_REVISION.Count
-                    Dim ELEMENTO As t_FILE_WATCHER = Nothing
-                    ELEMENTO = DirectCast(ARCHIVOS_REVISION.Item(i), main.t_FILE_WATCHER)
+                    Dim ELEMENTO As t_FILE_WATCHER = ARCHIVOS_REVISION.Item(i)
 
                     archivoRevision = ELEMENTO._1_FILE_WATCHER
                     nombreAntiguo = ELEMENTO._4_FILE_BEFORE
@@ -230,8 +229,8 @@ Partial Public Class main
         ' duplicates that differ only in case.
         Dim directorio As String = origen.Text.ToUpper
         Dim EXISTE As Boolean = sistema.existeRuta(directorio)
-        Dim NOMBRE As Boolean = CBool(IIf(origen.Items.Contains(directorio), False, True))
-        If (EXISTE = True) And (NOMBRE = True) Then
+        Dim NO_EN_LISTA As Boolean = Not origen.Items.Contains(directorio)
+        If (EXISTE = True) And (NO_EN_LISTA = True) Then
             origen.Items.Add(directorio)
             ' The colour shows only while the modal message box is open and is reset as soon as it
             ' closes.
@@ -243,7 +242,7 @@ Partial Public Class main
             origen.BackColor = Color.Pink
             MsgBox(idioma.getVALOR(280), MsgBoxStyle.Exclamation, idioma.getVALOR(105))
             origen.BackColor = Color.White
-        ElseIf NOMBRE = False Then
+        ElseIf NO_EN_LISTA = False Then
             origen.BackColor = Color.Honeydew
             MsgBox(idioma.getVALOR(281), MsgBoxStyle.Information, idioma.getVALOR(105))
             origen.BackColor = Color.White
@@ -255,8 +254,8 @@ Partial Public Class main
         ' entries.
         Dim directorio As String = destino.Text.ToUpper
         Dim EXISTE As Boolean = sistema.existeRuta(directorio)
-        Dim NOMBRE As Boolean = CBool(IIf(destino.Items.Contains(directorio), False, True))
-        If (EXISTE = True) And (NOMBRE = True) Then
+        Dim NO_EN_LISTA As Boolean = Not destino.Items.Contains(directorio)
+        If (EXISTE = True) And (NO_EN_LISTA = True) Then
             destino.Items.Add(directorio)
             destino.BackColor = Color.Honeydew
             MsgBox(idioma.getVALOR(284), MsgBoxStyle.Information, idioma.getVALOR(105))
@@ -266,7 +265,7 @@ Partial Public Class main
             destino.BackColor = Color.Pink
             MsgBox(idioma.getVALOR(280), MsgBoxStyle.Exclamation, idioma.getVALOR(105))
             destino.BackColor = Color.White
-        ElseIf NOMBRE = False Then
+        ElseIf NO_EN_LISTA = False Then
             destino.BackColor = Color.Honeydew
             MsgBox(idioma.getVALOR(281), MsgBoxStyle.Information, idioma.getVALOR(105))
             destino.BackColor = Color.White

@@ -295,7 +295,7 @@ Partial Public Class main
 
         'determino veces el color que debo usar (de la columna NOMBRE) para aplicarlo a la columna DIFERENCIAS
 
-        Dim listaAUX As DataGridView = New DataGridView
+        Dim listaAUX As DataGridView
         If idLista = 1 Then
             listaAUX = LISTA_ORIGEN
         Else
@@ -323,13 +323,10 @@ Partial Public Class main
             Dim TIME_F2 As DateTime = INFO_DESTINO.LastWriteTime        'fecha del destino ultima modificacion
             Dim DEBE_COMPARAR As Boolean = My.Computer.FileSystem.FileExists(f2)
 
-            Dim aColor As Color = New Color
-            Dim sColor As Color = New Color
-
             ' The colours come from the cname cell's own style, not the row's DefaultCellStyle, so
             ' whatever was set on that cell is what the differences column shows.
-            aColor = listaAUX(indiceColumnaNOMBRE, r).Style.BackColor
-            sColor = listaAUX(indiceColumnaNOMBRE, r).Style.ForeColor
+            Dim aColor As Color = listaAUX(indiceColumnaNOMBRE, r).Style.BackColor
+            Dim sColor As Color = listaAUX(indiceColumnaNOMBRE, r).Style.ForeColor
 
             listaAUX(indiceColumnaDIFERENCIAS, r).Style.BackColor = aColor
             listaAUX(indiceColumnaDIFERENCIAS, r).Style.SelectionBackColor = aColor

@@ -659,8 +659,6 @@ Partial Public Class main
             Dim tc1, tc2 As Color
             ir1 = 0
             Do While ir1 < LISTA_ORIGEN.Rows.Count
-                tc1 = New Color
-
                 tc1 = LISTA_ORIGEN.Rows(ir1).DefaultCellStyle.BackColor
 
                 If tc1 = COLOR_BG_NUEVO Then
@@ -683,7 +681,6 @@ Partial Public Class main
             ir2 = 0
             Do While ir2 < LISTA_DESTINO.Rows.Count
 
-                tc2 = New Color
                 tc2 = LISTA_DESTINO.Rows(ir2).DefaultCellStyle.BackColor
 
                 If tc2 = COLOR_BG_NUEVO Then

@@ -967,7 +967,7 @@ Partial Public Class main
 
     Public Function getLista() As DataGridView
 
-        Dim LD As New DataGridView
+        Dim LD As DataGridView
         If TBC.SelectedIndex = 0 Then
             LD = LISTA_ORIGEN
         Else

@@ -20,7 +20,7 @@ Partial Public Class main
 
         ' Precedence is today, then interval, then all, then the plain date filter.
         If forzarHoy Then
-            aviso_listado.Text = idioma.getVALOR(127) & " (" & fecha.Value & ") " & idioma.getVALOR(128) & " (" & sistema.getDateOrdenES(True).ToString().Replace(".", "/") & ")"
+            aviso_listado.Text = idioma.getVALOR(127) & " (" & fecha.Value & ") " & idioma.getVALOR(128) & " (" & sistema.getDateOrdenES(True).Replace(".", "/") & ")"
         ElseIf forzarInterv Then
 
             ' When both bounds are the same month and year, a single month is shown instead of a

@@ -323,7 +323,7 @@ Public Class panelconfig
             CFG_EXTENSIONES_IN.Text = CFG_EXTENSIONES_IN.Text.Replace("  ", " ")
         Loop
 
-        Dim entrada As String = CFG_EXTENSIONES_PREDEFINIDAS_IN.Text.ToString
+        Dim entrada As String = CFG_EXTENSIONES_PREDEFINIDAS_IN.Text
         Dim palabras() As String = entrada.Split(" "c)
         Dim palabra As String
 
@@ -367,7 +367,7 @@ Public Class panelconfig
             CFG_EXTENSIONES_OUT.Text = CFG_EXTENSIONES_OUT.Text.Replace("  ", " ")
         Loop
 
-        Dim entrada As String = CFG_EXTENSIONES_PREDEFINIDAS_OUT.Text.ToString
+        Dim entrada As String = CFG_EXTENSIONES_PREDEFINIDAS_OUT.Text
         Dim palabras() As String = entrada.Split(" "c)
         Dim palabra As String
 

@@ -126,7 +126,7 @@ Public Class proyectos
             Dim subDirs() As System.IO.DirectoryInfo = DIR_PROYECTOS.GetDirectories("*.*", IO.SearchOption.TopDirectoryOnly)
             Dim nombre As String
             For Each di In subDirs
-                nombre = System.IO.Path.GetFileName(di.FullName).ToString.ToUpper
+                nombre = System.IO.Path.GetFileName(di.FullName).ToUpper
                 If Not disponibles.Items.Contains(nombre) Then disponibles.Items.Add(nombre)
             Next
 

@@ -579,7 +579,7 @@ NEXT_PASO:
             swriter.WriteLine("---------------------------------------------------------")
             ' The keys must match the Select Case names in cargarCFG. Separator and blank lines
             ' have no "=" and are ignored on load, and cargarCFG does not read LANGUAGE back.
-            swriter.WriteLine("LANGUAGE=" + cfgParameters.IDIOMA_SELECTED.ToString.ToLower)
+            swriter.WriteLine("LANGUAGE=" + cfgParameters.IDIOMA_SELECTED.ToLower)
             swriter.WriteLine("---------------------------------------------------------")
             swriter.WriteLine("ORIGEN=" + cfgParameters.PATH_ORIGEN)
             swriter.WriteLine("DESTINO=" + cfgParameters.PATH_DESTINO)
@@ -589,9 +589,9 @@ NEXT_PASO:
             ' On load only "1", "2" or "3" is accepted; anything else becomes 1.
             swriter.WriteLine("ORDERBY=" + cfgParameters.ORDER_DATE.ToString.ToLower)
             swriter.WriteLine("COMPARER=" + cfgParameters.USE_COMPARER.ToString.ToUpper)
-            swriter.WriteLine("INCLUDE=" + cfgParameters.EXTENSIONES_SI.ToString.ToLower)
-            swriter.WriteLine("EXCLUDE=" + cfgParameters.EXTENSIONES_NO.ToString.ToLower)
-            swriter.WriteLine("DIRSNO=" + cfgParameters.DIRECTORIOS_NO.ToString.ToLower)
+            swriter.WriteLine("INCLUDE=" + cfgParameters.EXTENSIONES_SI.ToLower)
+            swriter.WriteLine("EXCLUDE=" + cfgParameters.EXTENSIONES_NO.ToLower)
+            swriter.WriteLine("DIRSNO=" + cfgParameters.DIRECTORIOS_NO.ToLower)
             swriter.WriteLine("AUTOANALYZE=" + cfgParameters.AUTO_ANALYZE.ToString.ToLower)
             swriter.WriteLine("TARGETNANALYZE=" + cfgParameters.TARGET_ANALYZE.ToString.ToLower)
 
@@ -823,7 +823,7 @@ NEXT_PASO:
 
             swriter.WriteLine("")
             swriter.WriteLine("---------------------------------------------------------")
-            swriter.WriteLine("LANGUAGE=" + cfgParameters.IDIOMA_SELECTED.ToString.ToLower)
+            swriter.WriteLine("LANGUAGE=" + cfgParameters.IDIOMA_SELECTED.ToLower)
             swriter.WriteLine("---------------------------------------------------------")
 
             swriter.WriteLine("")

@@ -321,7 +321,7 @@ Partial Public Class tool_analyzer
     ''' empty list opens nothing.
     ''' </summary>
     Public Sub cargarEnlace(ByVal id As Integer)
-        Dim lst As New ListBox
+        Dim lst As ListBox
 
         If (id = 1) Then
             lst = lista1

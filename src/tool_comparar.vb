@@ -335,13 +335,8 @@ Public Class tool_comparar
 
         barra_progreso.Visible = True
 
-        Dim finding As Integer = -1
-
         Dim longL1 As Integer
         Dim longL2 As Integer
-
-        Dim Text1 As String = contenido1.Text
-        Dim Text2 As String = contenido2.Text
 
         Dim count1 As Integer = contenido1.Lines.Count
         Dim count2 As Integer = contenido2.Lines.Count
@@ -349,7 +344,7 @@ Public Class tool_comparar
         ' Lines are compared only when both boxes hold text; an empty box has no lines.
         If count1 > 0 And count2 > 0 Then
 
-            ' The loop walks the longer text. Past the end of the shorter one, GetValue throws and
+            ' The loop walks the longer text. Past the end of the shorter one, its Lines index throws and
             ' the Catch skips that line, so no highlight is added.
             If count1 >= count2 Then
 
@@ -359,7 +354,7 @@ Public Class tool_comparar
                     Try
 
                         ' Línea contenido2
-                        Dim linesin2 As String = contenido2.Lines.GetValue(kline).ToString
+                        Dim linesin2 As String = contenido2.Lines(kline)
 
                         ' Buscar la línea en el texto 1
                         Dim i1 As Integer = contenido1.GetFirstCharIndexFromLine(kline)
@@ -413,7 +408,7 @@ Public Class tool_comparar
                     Try
 
                         ' Línea contenido1
-                        Dim linesin1 As String = contenido1.Lines.GetValue(kline).ToString
+                        Dim linesin1 As String = contenido1.Lines(kline)
 
                         ' Buscar la línea en el texto 2
                         Dim i2 As Integer = contenido2.GetFirstCharIndexFromLine(kline)
