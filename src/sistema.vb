@@ -21,7 +21,7 @@ Public Class sistema
     Public Shared ReadOnly s_f_actualizacion As String = "http://www.vendor-site.example/envato/versions/projectsync.html"
 
     'variable con la version actual de la aplicacion
-    Public Shared ReadOnly version_actual As Decimal = 14.0 / 10
+    Public Shared ReadOnly version_actual As Decimal = 1.4D
 
     'variable con la version actual de la aplicacion en modo string
     Public Shared ReadOnly version_actual_s As String = "1.4"
