@@ -166,8 +166,6 @@ Public Class tool_recopilar
 
         End If
 
-        Dim DIR_BASE As String = My.Application.Info.DirectoryPath & "\"
-
         Dim d_ENVIO, dcab As String
         ' The delivery folder is split by date and hour. Runs within the same hour share a folder,
         ' and CopyFile with True overwrites the files there.
