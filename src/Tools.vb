@@ -1,7 +1,7 @@
 Public Class tools
     Shared Sub recopilar()
-        Dim NG As New tool_recopilar
-        NG.ShowDialog()
+        Dim frm As New tool_recopilar
+        frm.ShowDialog()
     End Sub
 
     Public Shared Function comparador(Optional ByVal f1 As String = "", Optional ByVal f2 As String = "") As Boolean
@@ -42,8 +42,8 @@ Public Class tools
         ' Both files must exist. Otherwise no window opens and False is returned.
         If F1_exist And F2_exist = True Then
             Try
-                Dim NG As New tool_comparar(f1, f2)
-                NG.ShowDialog()
+                Dim frm As New tool_comparar(f1, f2)
+                frm.ShowDialog()
                 ' ShowDialog blocks until the window closes, so True is set only after it closes.
                 ' An exception while creating or showing it leaves the result False.
                 estado = True
@@ -63,8 +63,8 @@ Public Class tools
         Dim estado As Boolean
 
         Try
-            Dim NG As New tool_comparar()
-            NG.ShowDialog()
+            Dim frm As New tool_comparar()
+            frm.ShowDialog()
             estado = True
         Catch ex As Exception
 
